@@ -1,0 +1,16 @@
+Option Strict On
+Option Explicit On
+
+Imports System
+Imports System.ServiceModel
+
+
+Namespace HybridService
+    
+    Partial Public Class BriefManagerSoapClient
+        Inherits System.ServiceModel.ClientBase(Of Telvolia.SeltaVia.Hybrid.Printer.Core.Services.HybridService.BriefManagerSoap)
+        Implements Telvolia.SeltaVia.Hybrid.Printer.Core.Services.HybridService.BriefManagerSoap
+        
+    End Class
+    
+End Namespace

@@ -1,0 +1,64 @@
+'''<summary>
+'''EmailPrintPanel
+'''</summary>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class EmailPrintPanel
+    Inherits System.Windows.Controls.UserControl
+    Implements System.Windows.Markup.IComponentConnector
+
+    <System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1823:AvoidUnusedPrivateFields")>  _
+    Friend WithEvents EmailPrintControl As Telvolia.SeltaVia.Hybrid.Printer.Wpf.EmailPrintPanel
+
+    <System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1823:AvoidUnusedPrivateFields")>  _
+    Friend WithEvents txtRecipient As System.Windows.Controls.TextBox
+
+    <System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1823:AvoidUnusedPrivateFields")>  _
+    Friend WithEvents imgButton As System.Windows.Controls.Image
+
+    <System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1823:AvoidUnusedPrivateFields")>  _
+    Friend WithEvents txtSender As System.Windows.Controls.TextBox
+
+    Private _contentLoaded As Boolean
+
+    '''<summary>
+    '''InitializeComponent
+    '''</summary>
+    <System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("PresentationBuildTasks", "4.0.0.0")>  _
+    Public Sub InitializeComponent() Implements System.Windows.Markup.IComponentConnector.InitializeComponent
+        If _contentLoaded Then
+            Return
+        End If
+        _contentLoaded = true
+        Dim resourceLocater As System.Uri = New System.Uri("/Telvolia.Printer.Wpf;component/usercontrols/email/emailprintcontrol.xaml", System.UriKind.Relative)
+        System.Windows.Application.LoadComponent(Me, resourceLocater)
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     System.CodeDom.Compiler.GeneratedCodeAttribute("PresentationBuildTasks", "4.0.0.0"),  _
+     System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Never)>  _
+    Public Sub Connect(ByVal connectionId As Integer, ByVal target As Object) Implements System.Windows.Markup.IComponentConnector.Connect
+        If (connectionId = 1) Then
+            Me.EmailPrintControl = CType(target,Telvolia.SeltaVia.Hybrid.Printer.Wpf.EmailPrintPanel)
+            Return
+        End If
+        If (connectionId = 2) Then
+            AddHandler CType(target,System.Windows.Input.CommandBinding).CanExecute, New System.Windows.Input.CanExecuteRoutedEventHandler(AddressOf Me.CommandAdressBook_CanExecute)
+            AddHandler CType(target,System.Windows.Input.CommandBinding).Executed, New System.Windows.Input.ExecutedRoutedEventHandler(AddressOf Me.CommandAdressBook_Executed)
+            Return
+        End If
+        If (connectionId = 3) Then
+            Me.txtRecipient = CType(target,System.Windows.Controls.TextBox)
+            Return
+        End If
+        If (connectionId = 4) Then
+            Me.imgButton = CType(target,System.Windows.Controls.Image)
+            Return
+        End If
+        If (connectionId = 5) Then
+            Me.txtSender = CType(target,System.Windows.Controls.TextBox)
+            Return
+        End If
+        Me._contentLoaded = true
+    End Sub
+End Class

@@ -1,0 +1,5 @@
+''' <summary>
+''' Empty window. Its XAML defines only the title and size.
+''' </summary>
+Public Class PrintDialogSelectorSecondWindow
+End Class
