@@ -2,7 +2,6 @@ Imports System.Text
 Imports System.Data.SqlServerCe
 Imports log4net
 Imports Telvolia.SeltaVia.Hybrid.Common.Wcr
-Imports Telvolia.SeltaVia.Hybrid.Common.Wcr.Mapping
 
 ''' <summary>
 ''' Helpers for readable sizes, startup registration, merging tag results into job settings,

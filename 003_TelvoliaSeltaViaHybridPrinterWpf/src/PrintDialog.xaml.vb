@@ -2,7 +2,7 @@ Imports System.ComponentModel
 Imports System.Runtime.InteropServices
 Imports System.Windows
 Imports System.Windows.Input
-Imports Telvolia.Common.Wcr.Model
+Imports Telvolia.SeltaVia.Hybrid.Common.Wcr
 Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Definitions
 Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Model
 Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Services
