@@ -13,7 +13,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.CollectionDataContractAttribute(Name:="ArrayOfSignatureImage", [Namespace]:="https://api.vendor.example/hybrid/1.0.1/", ItemName:="Signature"),  _
+     System.Runtime.Serialization.CollectionDataContractAttribute(Name:="ArrayOfSignatureImage", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", ItemName:="Signature"),  _
      System.SerializableAttribute()>  _
     Public Class ArrayOfSignatureImage
         Inherits System.Collections.Generic.List(Of SignatureImage)

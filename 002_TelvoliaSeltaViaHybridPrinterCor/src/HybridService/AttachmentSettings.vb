@@ -15,7 +15,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="AttachmentSettings", [Namespace]:="https://api.vendor.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="AttachmentSettings", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class AttachmentSettings
         Inherits Object

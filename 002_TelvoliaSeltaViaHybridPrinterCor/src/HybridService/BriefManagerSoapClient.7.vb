@@ -14,7 +14,7 @@ Namespace HybridService
         ''' This follows the same lazy delegate caching and InvokeAsync pattern as the other Async
         ''' methods. The argument array holds only the credential, at index 0.
         ''' </summary>
-        Public Sub GetAllowedSmsCountriesAndCodesAsync(ByVal Authentication As Telvolia.SeltaVia.Hybrid.Printer.Core.Services.HybridService.Credential, ByVal userState As Object)
+        Public Overloads Sub GetAllowedSmsCountriesAndCodesAsync(ByVal Authentication As Telvolia.SeltaVia.Hybrid.Printer.Core.Services.HybridService.Credential, ByVal userState As Object)
             ' The three delegates are created on first use and kept in fields, so later calls on
             ' this client reuse them instead of allocating new ones. InvokeAsync needs all three:
             ' begin, end and completed.

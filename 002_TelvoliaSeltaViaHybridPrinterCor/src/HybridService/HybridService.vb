@@ -9,7 +9,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CostObject", [Namespace]:="https://api.hybrid.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CostObject", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class CostObject
         Inherits Object
@@ -132,7 +132,7 @@ Namespace HybridService
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetAttachmentPreview_Response", [Namespace]:="https://api.hybrid.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetAttachmentPreview_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetAttachmentPreview_Response
         Inherits Object
@@ -202,7 +202,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.CollectionDataContractAttribute(Name:="ArrayOfBase64Binary", [Namespace]:="https://api.hybrid.example/hybrid/1.0.1/", ItemName:="base64Binary"),  _
+     System.Runtime.Serialization.CollectionDataContractAttribute(Name:="ArrayOfBase64Binary", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", ItemName:="base64Binary"),  _
      System.SerializableAttribute()>  _
     Public Class ArrayOfBase64Binary
         Inherits System.Collections.Generic.List(Of Byte())
@@ -214,7 +214,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CreateCircularJob_Response", [Namespace]:="https://api.hybrid.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CreateCircularJob_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class CreateCircularJob_Response
         Inherits Object
@@ -302,7 +302,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CreateSerialJob_Response", [Namespace]:="https://api.hybrid.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CreateSerialJob_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class CreateSerialJob_Response
         Inherits Object
@@ -385,7 +385,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetAttachment_Response", [Namespace]:="https://api.hybrid.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetAttachment_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetAttachment_Response
         Inherits Object
@@ -454,7 +454,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetAvailableAttachmentMethods_Response", [Namespace]:="https://api.hybrid.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetAvailableAttachmentMethods_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetAvailableAttachmentMethods_Response
         Inherits Object

@@ -8,7 +8,7 @@ Namespace HybridService
     ''' </summary>
     <GeneratedCode("System.Runtime.Serialization", "4.0.0.0")>
     <DataContract(Name:="JobStatusEnum",
-    Namespace:="https://api.vendor.example/hybrid/1.0.1/")>
+    Namespace:="https://api.lettergate.example/hybrid/1.0.1/")>
     Public Enum JobStatusEnum As Integer
         ''' <summary>
         ''' EnumMember without a Value serializes the member name, not the number, so renaming a

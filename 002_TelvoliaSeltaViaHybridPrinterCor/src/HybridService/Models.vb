@@ -15,7 +15,7 @@ Namespace HybridService
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="IsJobProcessing_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="IsJobProcessing_Response")>  _
 Public Class IsJobProcessing_Response
     Inherits BaseResponse
 
@@ -49,7 +49,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="AddPreset_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="AddPreset_Response")>  _
 Public Class AddPreset_Response
     Inherits BaseResponse
 
@@ -83,7 +83,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="DeletePreset_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="DeletePreset_Response")>  _
 Public Class DeletePreset_Response
     Inherits BaseResponse
 
@@ -92,7 +92,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="GetPresets_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="GetPresets_Response")>  _
 Public Class GetPresets_Response
     Inherits BaseResponse
 
@@ -122,7 +122,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="UpdatePreset_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="UpdatePreset_Response")>  _
 Public Class UpdatePreset_Response
     Inherits BaseResponse
 
@@ -131,7 +131,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="GetPresetById_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="GetPresetById_Response")>  _
 Public Class GetPresetById_Response
     Inherits BaseResponse
 
@@ -155,7 +155,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="GetInvoice_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="GetInvoice_Response")>  _
 Public Class GetInvoice_Response
     Inherits BaseResponse
 
@@ -179,7 +179,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="GetInvoices_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="GetInvoices_Response")>  _
 Public Class GetInvoices_Response
     Inherits BaseResponse
 
@@ -203,7 +203,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="DisableConsolidatedConsignment_Response")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="DisableConsolidatedConsignment_Response")>  _
 Public Class DisableConsolidatedConsignment_Response
     Inherits BaseResponse
 
@@ -216,7 +216,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.CollectionDataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="ArrayOfString", ItemName:="string")>  _
+ System.Runtime.Serialization.CollectionDataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="ArrayOfString", ItemName:="string")>  _
 Public Class ArrayOfString
     Inherits System.Collections.Generic.List(Of String)
 
@@ -229,7 +229,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="CountryCode")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="CountryCode")>  _
 Public Class CountryCode
     Inherits Object
     Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -305,7 +305,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="Preset")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="Preset")>  _
 Public Class Preset
     Inherits Object
     Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -427,7 +427,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="Settings")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="Settings")>  _
 Public Class Settings
     Inherits Object
     Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -490,7 +490,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="PrintSettings")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="PrintSettings")>  _
 Public Class PrintSettings
     Inherits Object
     Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -622,7 +622,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="JobSettings")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="JobSettings")>  _
 Public Class JobSettings
     Inherits Object
     Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -771,7 +771,7 @@ End Class
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
  System.SerializableAttribute(),  _
  System.Diagnostics.DebuggerStepThroughAttribute(),  _
- System.Runtime.Serialization.CollectionDataContractAttribute([Namespace]:="https://api.hybrid-print.example/hybrid/1.0.1/", Name:="ArrayOfAttachmentSettings", ItemName:="Attachment")>  _
+ System.Runtime.Serialization.CollectionDataContractAttribute([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="ArrayOfAttachmentSettings", ItemName:="Attachment")>  _
 Public Class ArrayOfAttachmentSettings
     Inherits System.Collections.Generic.List(Of AttachmentSettings)
 

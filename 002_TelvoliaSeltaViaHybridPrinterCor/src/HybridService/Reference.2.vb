@@ -12,7 +12,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="PreviewCopie_Response", [Namespace]:="https://api.mailservice.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="PreviewCopie_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class PreviewCopie_Response
         Inherits Object
@@ -127,7 +127,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CheckAuth_Response", [Namespace]:="https://api.mailservice.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CheckAuth_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class CheckAuth_Response
         Inherits Object
@@ -239,7 +239,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="UserGroup", [Namespace]:="https://api.mailservice.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="UserGroup", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class UserGroup
         Inherits Object
@@ -306,7 +306,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="Options", [Namespace]:="https://api.mailservice.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="Options", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class Options
         Inherits Object
@@ -739,7 +739,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="SignCredentials", [Namespace]:="https://api.mailservice.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SignCredentials", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class SignCredentials
         Inherits Object

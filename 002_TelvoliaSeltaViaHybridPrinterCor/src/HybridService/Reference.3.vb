@@ -9,7 +9,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CreateSms_Response", [Namespace]:="https://api.sample-vendor.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CreateSms_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Partial Public Class CreateSms_Response
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -166,7 +166,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="SafeTransferOptions", [Namespace]:="https://api.sample-vendor.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="SafeTransferOptions", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Partial Public Class SafeTransferOptions
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -407,7 +407,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CreateJob_Response", [Namespace]:="https://api.sample-vendor.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CreateJob_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Partial Public Class CreateJob_Response
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -525,7 +525,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CreateOcrJob_Response", [Namespace]:="https://api.sample-vendor.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CreateOcrJob_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Partial Public Class CreateOcrJob_Response
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -660,7 +660,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="Ocr", [Namespace]:="https://api.sample-vendor.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="Ocr", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Partial Public Class Ocr
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -733,7 +733,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CreateAdvertisingJob_Response", [Namespace]:="https://api.sample-vendor.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CreateAdvertisingJob_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Partial Public Class CreateAdvertisingJob_Response
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged

@@ -8,7 +8,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="AdvertisingPriceProcessingFee", [Namespace]:="https://api.hybridmail.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="AdvertisingPriceProcessingFee", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class AdvertisingPriceProcessingFee
         Inherits Object
@@ -102,7 +102,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CreateBatchJob_Response", [Namespace]:="https://api.hybridmail.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CreateBatchJob_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class CreateBatchJob_Response
         Inherits Object
@@ -228,7 +228,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetJobstatus_Response", [Namespace]:="https://api.hybridmail.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetJobstatus_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetJobstatus_Response
         Inherits Object
@@ -448,7 +448,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="JobType", [Namespace]:="https://api.hybridmail.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="JobType", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class JobType
         Inherits Object
@@ -513,7 +513,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="JobStatus", [Namespace]:="https://api.hybridmail.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="JobStatus", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class JobStatus
         Inherits Object
@@ -597,7 +597,7 @@ Namespace HybridService
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetJobIdFromClientTransactionId_Response", [Namespace]:="https://api.hybridmail.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetJobIdFromClientTransactionId_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetJobIdFromClientTransactionId_Response
         Inherits Object

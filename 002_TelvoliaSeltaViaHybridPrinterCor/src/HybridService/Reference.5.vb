@@ -6,7 +6,7 @@ Namespace HybridService
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="PreviewDocumentFirstPage_Response", [Namespace]:="https://api.hybridprint.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="PreviewDocumentFirstPage_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Partial Public Class PreviewDocumentFirstPage_Response
         Inherits Object
@@ -118,7 +118,7 @@ Namespace HybridService
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="PreviewDocumentRecipient_Response", [Namespace]:="https://api.hybridprint.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="PreviewDocumentRecipient_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Partial Public Class PreviewDocumentRecipient_Response
         Inherits Object
@@ -210,7 +210,7 @@ Namespace HybridService
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetDocumentRecipient_Response", [Namespace]:="https://api.hybridprint.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetDocumentRecipient_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Partial Public Class GetDocumentRecipient_Response
         Inherits Object
@@ -284,7 +284,7 @@ Namespace HybridService
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CalculateAdvertisingJob_Response", [Namespace]:="https://api.hybridprint.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CalculateAdvertisingJob_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Partial Public Class CalculateAdvertisingJob_Response
         Inherits Object
@@ -380,7 +380,7 @@ Namespace HybridService
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CalculateAdvertisingJobInput_Response", [Namespace]:="https://api.hybridprint.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CalculateAdvertisingJobInput_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Partial Public Class CalculateAdvertisingJobInput_Response
         Inherits Object
@@ -468,7 +468,7 @@ Namespace HybridService
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CalculatePrice_Response", [Namespace]:="https://api.hybridprint.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CalculatePrice_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Partial Public Class CalculatePrice_Response
         Inherits Object
@@ -562,7 +562,7 @@ Namespace HybridService
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="CalculatePriceInput_Response", [Namespace]:="https://api.hybridprint.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="CalculatePriceInput_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Partial Public Class CalculatePriceInput_Response
         Inherits Object

@@ -8,7 +8,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetContingent_Response", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetContingent_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetContingent_Response
         Inherits Object
@@ -107,7 +107,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetAvailableEnvelopingMethods_Response", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetAvailableEnvelopingMethods_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetAvailableEnvelopingMethods_Response
         Inherits Object
@@ -181,7 +181,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="EnvelopingMethod", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="EnvelopingMethod", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class EnvelopingMethod
         Inherits BaseMethod
@@ -193,7 +193,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="BaseMethod", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="BaseMethod", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute(),  _
      System.Runtime.Serialization.KnownTypeAttribute(GetType(PaperMethod)),  _
      System.Runtime.Serialization.KnownTypeAttribute(GetType(ConvertMethod)),  _
@@ -276,7 +276,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="PaperMethod", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="PaperMethod", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class PaperMethod
         Inherits BaseMethod
@@ -284,7 +284,7 @@ Namespace HybridService
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="ConvertMethod", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="ConvertMethod", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class ConvertMethod
         Inherits BaseMethod
@@ -292,7 +292,7 @@ Namespace HybridService
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="DeliverByMethod", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="DeliverByMethod", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class DeliverByMethod
         Inherits BaseMethod
@@ -300,7 +300,7 @@ Namespace HybridService
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="AttachmentMethod", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="AttachmentMethod", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class AttachmentMethod
         Inherits BaseMethod
@@ -312,7 +312,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetAvailablePaperMethods_Response", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetAvailablePaperMethods_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetAvailablePaperMethods_Response
         Inherits Object
@@ -379,7 +379,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetAvailableConvertMethods_Response", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetAvailableConvertMethods_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetAvailableConvertMethods_Response
         Inherits Object
@@ -445,7 +445,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="GetSupportedFileFormats_Response", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="GetSupportedFileFormats_Response", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class GetSupportedFileFormats_Response
         Inherits Object
@@ -517,7 +517,7 @@ Namespace HybridService
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="FileFormat", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/"),  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="FileFormat", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/"),  _
      System.SerializableAttribute()>  _
     Public Class FileFormat
         Inherits Object

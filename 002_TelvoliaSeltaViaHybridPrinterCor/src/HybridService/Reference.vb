@@ -12,7 +12,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="File", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="File", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Public Class File
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -336,7 +336,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="Signature", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="Signature", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Public Class Signature
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -533,7 +533,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="NotePaper", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="NotePaper", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Public Class NotePaper
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -599,7 +599,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.CollectionDataContractAttribute(Name:="ArrayOfJobAttachment", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/", ItemName:="Attachment")>  _
+     System.Runtime.Serialization.CollectionDataContractAttribute(Name:="ArrayOfJobAttachment", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", ItemName:="Attachment")>  _
     Public Class ArrayOfJobAttachment
         Inherits System.Collections.Generic.List(Of JobAttachment)
     End Class
@@ -611,7 +611,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="JobAttachment", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="JobAttachment", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Public Class JobAttachment
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged
@@ -751,7 +751,7 @@ Namespace HybridService
     <System.SerializableAttribute(),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
-     System.Runtime.Serialization.DataContractAttribute(Name:="Copies", [Namespace]:="https://api.printhub.example/hybrid/1.0.1/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Name:="Copies", [Namespace]:="https://api.lettergate.example/hybrid/1.0.1/")>  _
     Public Class Copies
         Inherits Object
         Implements System.Runtime.Serialization.IExtensibleDataObject, System.ComponentModel.INotifyPropertyChanged

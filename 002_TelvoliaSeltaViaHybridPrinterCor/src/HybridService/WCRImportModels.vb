@@ -10,7 +10,7 @@ Namespace HybridService
 	<Serializable>
 	<DebuggerStepThrough>
 	<System.CodeDom.Compiler.GeneratedCode("System.Runtime.Serialization", "4.0.0.0")>
-	<DataContract([Namespace]:="https://api.hybrid-mail.example/hybrid/1.0.1/", Name:="Delivery")>
+	<DataContract([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="Delivery")>
 	Public Class Delivery
 		Inherits Object
 		Implements INotifyPropertyChanged, IExtensibleDataObject
@@ -188,7 +188,7 @@ Namespace HybridService
 	<Serializable>
 	<DebuggerStepThrough>
 	<System.CodeDom.Compiler.GeneratedCode("System.Runtime.Serialization", "4.0.0.0")>
-	<CollectionDataContract([Namespace]:="https://api.hybrid-mail.example/hybrid/1.0.1/", Name:="ArrayOfString1", ItemName:="Parameter")>
+	<CollectionDataContract([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="ArrayOfString1", ItemName:="Parameter")>
 	Public Class ArrayOfString1
 		Inherits List(Of String)
 	End Class
@@ -200,7 +200,7 @@ Namespace HybridService
 	<Serializable>
 	<DebuggerStepThrough>
 	<System.CodeDom.Compiler.GeneratedCode("System.Runtime.Serialization", "4.0.0.0")>
-	<DataContract([Namespace]:="https://api.hybrid-mail.example/hybrid/1.0.1/", Name:="Recipient")>
+	<DataContract([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="Recipient")>
 	Public Class Recipient
 		Inherits Object
 		Implements INotifyPropertyChanged, IExtensibleDataObject
@@ -444,7 +444,7 @@ Namespace HybridService
 	<Serializable>
 	<DebuggerStepThrough>
 	<System.CodeDom.Compiler.GeneratedCode("System.Runtime.Serialization", "4.0.0.0")>
-	<DataContract([Namespace]:="https://api.hybrid-mail.example/hybrid/1.0.1/", Name:="DocumentData")>
+	<DataContract([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="DocumentData")>
 	Public Class DocumentData
 		Inherits Object
 		Implements INotifyPropertyChanged, IExtensibleDataObject
@@ -580,7 +580,7 @@ Namespace HybridService
 	<Serializable>
 	<DebuggerStepThrough>
 	<System.CodeDom.Compiler.GeneratedCode("System.Runtime.Serialization", "4.0.0.0")>
-	<DataContract([Namespace]:="https://api.hybrid-mail.example/hybrid/1.0.1/", Name:="DeMail")>
+	<DataContract([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="DeMail")>
 	Public Class DeMail
 		Inherits Object
 		Implements INotifyPropertyChanged, IExtensibleDataObject
@@ -688,7 +688,7 @@ Namespace HybridService
 	<Serializable>
 	<DebuggerStepThrough>
 	<System.CodeDom.Compiler.GeneratedCode("System.Runtime.Serialization", "4.0.0.0")>
-	<DataContract([Namespace]:="https://api.hybrid-mail.example/hybrid/1.0.1/", Name:="OcrRegion")>
+	<DataContract([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="OcrRegion")>
 	Public Class OcrRegion
 		Inherits Object
 		Implements INotifyPropertyChanged, IExtensibleDataObject
@@ -865,7 +865,7 @@ Namespace HybridService
 	<Serializable>
 	<DebuggerStepThrough>
 	<System.CodeDom.Compiler.GeneratedCode("System.Runtime.Serialization", "4.0.0.0")>
-	<CollectionDataContract([Namespace]:="https://api.hybrid-mail.example/hybrid/1.0.1/", Name:="ArrayOfString2", ItemName:="CopyEmailAddress")>
+	<CollectionDataContract([Namespace]:="https://api.lettergate.example/hybrid/1.0.1/", Name:="ArrayOfString2", ItemName:="CopyEmailAddress")>
 	Public Class ArrayOfString2
 		Inherits List(Of String)
 	End Class
