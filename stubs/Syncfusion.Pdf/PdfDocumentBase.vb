@@ -42,16 +42,26 @@ Namespace Syncfusion.Pdf
                 Inner.Options.CompressContentStreams = True
                 Inner.Options.FlateEncodeMode = PdfSharp.Pdf.PdfFlateEncodeMode.BestCompression
             End If
-            If FormOrNothing IsNot Nothing AndAlso FormOrNothing.Flatten AndAlso Inner.AcroForm IsNot Nothing Then
+            If FormOrNothing IsNot Nothing AndAlso FormOrNothing.Flatten AndAlso HasAcroForm Then
                 Inner.Flatten()
             End If
-            Inner.Save(stream, False)
+            Dim bytes = ToBytes()
+            stream.Write(bytes, 0, bytes.Length)
         End Sub
 
-        ''' <summary>The document as it stands now, as PDF bytes.</summary>
+        Friend ReadOnly Property HasAcroForm As Boolean
+            Get
+                Return Inner.Internals.Catalog.Elements.ContainsKey("/AcroForm")
+            End Get
+        End Property
+
+        ''' <summary>The document as it stands now, as PDF bytes. PDFsharp saves a document once only, so the
+        ''' document carries on as a fresh copy of what was saved.</summary>
         Friend Function ToBytes() As Byte()
             Using stream As New MemoryStream()
                 Inner.Save(stream, False)
+                Inner.Dispose()
+                Inner = Open(stream.ToArray(), PdfDocumentOpenMode.Modify)
                 Return stream.ToArray()
             End Using
         End Function
@@ -70,14 +80,16 @@ Namespace Syncfusion.Pdf
         ''' <summary>Opens PDF bytes with PDFsharp; a document that asks for a password fails with PdfDocumentException.</summary>
         Friend Shared Function Open(bytes As Byte(), mode As PdfDocumentOpenMode) As PdfSharp.Pdf.PdfDocument
             Dim askedForPassword = False
+            Dim doc As PdfSharp.Pdf.PdfDocument = Nothing
             Try
-                Return PdfReader.Open(New MemoryStream(bytes), mode, Sub(args As PdfPasswordProviderArgs)
-                                                                        askedForPassword = True
-                                                                        args.Abort = True
-                                                                    End Sub)
+                doc = PdfReader.Open(New MemoryStream(bytes), mode, Sub(args As PdfPasswordProviderArgs)
+                                                                       askedForPassword = True
+                                                                       args.Abort = True
+                                                                   End Sub)
             Catch ex As Exception When askedForPassword
-                Throw New PdfDocumentException("Can't open an encrypted document. The password is invalid.", ex)
             End Try
+            If askedForPassword Then Throw New PdfDocumentException("Can't open an encrypted document. The password is invalid.")
+            Return doc
         End Function
 
     End Class
@@ -106,8 +118,9 @@ Namespace Syncfusion.Pdf
         ''' <summary>Appends page pageIndex (0-based) of ldDoc, as ldDoc stands now.</summary>
         Public Function ImportPage(ldDoc As Parsing.PdfLoadedDocument, pageIndex As Integer) As PdfPageBase
             Using source = Open(ldDoc.ToBytes(), PdfDocumentOpenMode.Import)
-                Return New PdfPageBase(Me, Inner.AddPage(source.Pages(pageIndex)))
+                Inner.AddPage(source.Pages(pageIndex))
             End Using
+            Return New PdfPageBase(Me, Inner.PageCount - 1)
         End Function
 
     End Class
@@ -115,30 +128,26 @@ Namespace Syncfusion.Pdf
     Public Class PdfPageBase
 
         Private ReadOnly _owner As PdfDocumentBase
-        Friend ReadOnly Page As PdfSharp.Pdf.PdfPage
+        Private ReadOnly _index As Integer
 
-        Friend Sub New(owner As PdfDocumentBase, page As PdfSharp.Pdf.PdfPage)
+        Friend Sub New(owner As PdfDocumentBase, index As Integer)
             _owner = owner
-            Me.Page = page
+            _index = index
         End Sub
 
         Public Property Rotation As PdfPageRotateAngle
             Get
-                Return CType((((Page.Rotate \ 90) Mod 4) + 4) Mod 4, PdfPageRotateAngle)
+                Return CType((((_owner.Inner.Pages(_index).Rotate \ 90) Mod 4) + 4) Mod 4, PdfPageRotateAngle)
             End Get
             Set(value As PdfPageRotateAngle)
-                Page.Rotate = CInt(value) * 90
+                _owner.Inner.Pages(_index).Rotate = CInt(value) * 90
             End Set
         End Property
 
         ''' <summary>The page's text through PdfPig, line by line in content order, whatever layout says.</summary>
         Public Function ExtractText(layout As Boolean) As String
-            Dim index = 0
-            While _owner.Inner.Pages(index) IsNot Page
-                index += 1
-            End While
             Using doc = UglyToad.PdfPig.PdfDocument.Open(_owner.ToBytes())
-                Return UglyToad.PdfPig.DocumentLayoutAnalysis.TextExtractor.ContentOrderTextExtractor.GetText(doc.GetPage(index + 1))
+                Return UglyToad.PdfPig.DocumentLayoutAnalysis.TextExtractor.ContentOrderTextExtractor.GetText(doc.GetPage(_index + 1))
             End Using
         End Function
 
@@ -173,8 +182,8 @@ Namespace Syncfusion.Pdf
     Public Class PdfDocumentException
         Inherits Exception
 
-        Public Sub New(message As String, innerException As Exception)
-            MyBase.New(message, innerException)
+        Public Sub New(message As String)
+            MyBase.New(message)
         End Sub
     End Class
 

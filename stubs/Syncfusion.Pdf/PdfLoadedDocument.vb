@@ -20,7 +20,7 @@ Namespace Syncfusion.Pdf.Parsing
         Public Sub New(bytes As Byte())
             Inner = Open(bytes, PdfDocumentOpenMode.Modify)
             _pages = New PdfLoadedPageCollection(Me)
-            If Inner.AcroForm IsNot Nothing Then _form = New PdfLoadedForm
+            If HasAcroForm Then _form = New PdfLoadedForm
         End Sub
 
         Private Shared Function ReadAll(stream As Stream) As Byte()
@@ -73,13 +73,14 @@ Namespace Syncfusion.Pdf.Parsing
 
         Default Public ReadOnly Property Item(index As Integer) As PdfPageBase
             Get
-                Return New PdfPageBase(_doc, _doc.Inner.Pages(index))
+                Return New PdfPageBase(_doc, index)
             End Get
         End Property
 
         ''' <summary>Inserts a new empty page at index (0-based).</summary>
         Public Function Insert(index As Integer) As PdfPageBase
-            Return New PdfPageBase(_doc, _doc.Inner.InsertPage(index))
+            _doc.Inner.InsertPage(index)
+            Return New PdfPageBase(_doc, index)
         End Function
 
         Public Sub RemoveAt(index As Integer)
