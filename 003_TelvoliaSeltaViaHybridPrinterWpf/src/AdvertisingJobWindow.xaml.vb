@@ -244,7 +244,7 @@ Partial Public Class AdvertisingJobForm
     ''' <summary>
     ''' One PrintDocument is reused for every print; its PrintPage handler draws _screenImage.
     ''' </summary>
-    Private WithEvents _pd As Printing.PrintDocument = New Printing.PrintDocument()
+    Private WithEvents _pd As System.Drawing.Printing.PrintDocument = New System.Drawing.Printing.PrintDocument()
 
     Private _screenImage As Bitmap = Nothing
     ''' <summary>

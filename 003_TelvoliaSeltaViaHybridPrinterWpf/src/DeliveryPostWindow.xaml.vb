@@ -158,7 +158,7 @@ Public Class DeliveryPostWindow
 
     Private Sub RefreshCommandBinding_Executed(ByVal sender As System.Object, ByVal e As System.Windows.Input.ExecutedRoutedEventArgs)
         ' Simulate a 2000 millisecond long action.
-        Threading.Thread.Sleep(2000)
+        System.Threading.Thread.Sleep(2000)
         e.Handled = True
     End Sub
 

@@ -546,7 +546,7 @@ Public Class PrintDialog
     ''' prompt to check the credentials in the title.
     ''' </summary>
     Private Sub UpdateTitleForUser()
-        Dim thread = New Threading.Thread(Sub()
+        Dim thread = New System.Threading.Thread(Sub()
                                               Try
                                                   If Me._settings.FunctionVisibility.ContingentPrice = False Then
                                                       Me.Dispatcher.BeginInvoke(Sub()

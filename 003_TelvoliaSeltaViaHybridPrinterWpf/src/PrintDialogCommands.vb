@@ -7,15 +7,15 @@ Imports System.Windows.Input
 ''' <remarks></remarks>
 Public Class PrintDialogCommands : Inherits Window
 	''' <summary>
-	''' Commands of the print dialog. CommandCancel shares its name with the cancel commands of
+	''' Commands of the print dialog. Cancel shares its name with the cancel commands of
 	''' other dialogs, but each is a separate RoutedCommand instance, so a binding must name
 	''' this class.
 	''' </summary>
-	Public Shared CommandWcr = New RoutedCommand("CommandWcr", GetType(PrintDialogCommands))
-	Public Shared CommandSend = New RoutedCommand("CommandSend", GetType(PrintDialogCommands))
-	Public Shared CommandCalculatePrice = New RoutedCommand("CommandCalculatePrice", GetType(PrintDialogCommands))
-	Public Shared CommandPreview = New RoutedCommand("CommandPreview", GetType(PrintDialogCommands))
-	Public Shared CommandCancel = New RoutedCommand("CommandCancel", GetType(PrintDialogCommands))
+	Public Shared Wcr = New RoutedCommand("CommandWcr", GetType(PrintDialogCommands))
+	Public Shared Send = New RoutedCommand("CommandSend", GetType(PrintDialogCommands))
+	Public Shared CalculatePrice = New RoutedCommand("CommandCalculatePrice", GetType(PrintDialogCommands))
+	Public Shared Preview = New RoutedCommand("CommandPreview", GetType(PrintDialogCommands))
+	Public Shared Cancel = New RoutedCommand("CommandCancel", GetType(PrintDialogCommands))
 	Public Shared CommandSaveAndClose = New RoutedCommand("CommandSaveAndClose", GetType(PrintDialogCommands))
 
 	''' <summary>
@@ -42,5 +42,5 @@ Public Class PrintDialogCommands : Inherits Window
 	''' Druckdaten in Sammeldatei einfügen
 	''' </summary>
 	''' <remarks></remarks>
-	Public Shared CommandCollect = New RoutedCommand("CommandCollect", GetType(PrintDialogCommands))
+	Public Shared Collect = New RoutedCommand("CommandCollect", GetType(PrintDialogCommands))
 End Class

@@ -29,7 +29,7 @@ Public Class PrinterSelectionControl
 		Dim printers As New List(Of PrinterEntry)
 		' The printer list is read once here, so printers installed later only show up in a new
 		' instance of the control.
-		For Each printer In Core.Services.Tools.GetPrinters()
+		For Each printer As String In Core.Services.Tools.GetPrinters()
 			printers.Add(New PrinterEntry(printer))
 		Next
 		Me.PrinterEntries = New System.Windows.Data.ListCollectionView(printers)

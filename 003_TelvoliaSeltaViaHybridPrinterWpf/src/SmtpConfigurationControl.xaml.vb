@@ -58,7 +58,7 @@ Partial Public Class SmtpConfigurationView
 
     Private Sub CheckSmtp(sender As Object, e As ComponentModel.DoWorkEventArgs)
         ' Only waits one second. No server is contacted.
-        Threading.Thread.Sleep(1000)
+        System.Threading.Thread.Sleep(1000)
     End Sub
 
     Private Sub CheckSmtpCompleted(sender As Object, e As ComponentModel.RunWorkerCompletedEventArgs)

@@ -39,6 +39,18 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property SafeTransferPosition() As String
+            Get
+                Return CType(Me("SafeTransferPosition"),String)
+            End Get
+            Set
+                Me("SafeTransferPosition") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,4 @@
+''' <summary>
+''' A parameterless Sub to hand to Dispatcher.BeginInvoke.
+''' </summary>
+Public Delegate Sub VoidHandler()
