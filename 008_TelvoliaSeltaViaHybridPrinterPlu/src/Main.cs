@@ -144,7 +144,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception config dialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -169,7 +169,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception sms dialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -193,7 +193,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception sms dialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -239,7 +239,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception adjob dialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -264,7 +264,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception adjob dialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -290,7 +290,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception adjob dialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -344,7 +344,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception watcher dialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -377,7 +377,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception watcher dialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -392,13 +392,13 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 var file = args[1];
                 if (!file.ToLower().EndsWith(".pdf"))
                 {
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.PdfOnly), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NoPdfParameter), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     return;
                 }
                 if (!File.Exists(file))
                 {
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.InvalidFile), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.FileNotExist), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     return;
                 }
@@ -420,7 +420,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     _logger.Fatal("Exception simple printdialog", _ex);
                     ProjectData.SetProjectError(ex);
                     var exception = ex;
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
                     return;
@@ -431,13 +431,13 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 var file = args[0];
                 if (!file.ToLower().EndsWith(".pdf"))
                 {
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.PdfOnly), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NoPdfParameter), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     return;
                 }
                 if (!File.Exists(file))
                 {
-                    Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.InvalidFile), MsgBoxStyle.Critical,
+                    Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.FileNotExist), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     return;
                 }
@@ -495,7 +495,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                         _logger.Fatal("Exception printdialog", _ex);
                         ProjectData.SetProjectError(ex);
                         var exception = ex;
-                        Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+                        Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                             "TELVOLIA post - BriefManager");
                         ProjectData.ClearProjectError();
                         return;
@@ -540,7 +540,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
             }
             else
             {
-                Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.InvalidCall), MsgBoxStyle.Critical,
+                Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NoValidParameter), MsgBoxStyle.Critical,
                     "TELVOLIA post - BriefManager");
             }
         }
@@ -572,7 +572,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
         /// </summary>
         private static void HandleUnhandledException(object sender, DispatcherUnhandledExceptionEventArgs e)
         {
-            Interaction.MsgBox(LocalizationManager.GetString(ErrorEnum.GeneralError), MsgBoxStyle.Critical,
+            Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                     "TELVOLIA post - BriefManager");
             e.Handled = true;
             Application.Current.Shutdown(999);
