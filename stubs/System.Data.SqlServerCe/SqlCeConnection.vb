@@ -9,9 +9,12 @@ Namespace System.Data.SqlServerCe
 
         ''' <summary>Only Data Source counts; it names the SQLite file.</summary>
         Public Sub New(connectionString As String)
+            Me.ConnectionString = connectionString
             _path = DataSource(connectionString)
             Inner = New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = _path}.ConnectionString)
         End Sub
+
+        Public ReadOnly Property ConnectionString As String
 
         Friend Shared Function DataSource(connectionString As String) As String
             Dim builder As New Common.DbConnectionStringBuilder With {.ConnectionString = connectionString}
