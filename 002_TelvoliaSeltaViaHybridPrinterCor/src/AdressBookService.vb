@@ -1,0 +1,119 @@
+Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Model
+
+''' <summary>
+''' Singleton that keeps the user's address book: entries and groups, each stored as one XML list
+''' in the user's registry key, next to the settings. Every call reads the lists anew.
+''' </summary>
+Public Class AdressBookService
+
+    Private Shared _logger As log4net.ILog = log4net.LogManager.GetLogger(GetType(AdressBookService))
+
+    Private Shared _instance As New Lazy(Of AdressBookService)(Function() New AdressBookService())
+
+    Public Shared ReadOnly Property Instance As AdressBookService
+        Get
+            Return _instance.Value
+        End Get
+    End Property
+
+    Private ReadOnly Property KeyName As String
+        Get
+            Return SettingsService.RegistryName + "AddressBook"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The Ids of all entries, as strings.
+    ''' </summary>
+    Public Function GetEntries() As List(Of String)
+        Return Load(Of AddressbookEntry)("Entries").Select(Function(e) e.Id.ToString()).ToList()
+    End Function
+
+    Public Function GetEntryById(id As Guid) As AddressbookEntry
+        Return Load(Of AddressbookEntry)("Entries").Where(Function(e) e.Id = id).FirstOrDefault
+    End Function
+
+    Public Sub InsertEntry(entry As AddressbookEntry)
+        Dim list = Load(Of AddressbookEntry)("Entries")
+        list.Add(entry)
+        Save("Entries", list)
+    End Sub
+
+    Public Sub UpdateEntry(entry As AddressbookEntry)
+        Dim list = Load(Of AddressbookEntry)("Entries")
+        Dim index = list.FindIndex(Function(e) e.Id = entry.Id)
+        If index >= 0 Then
+            list(index) = entry
+            Save("Entries", list)
+        End If
+    End Sub
+
+    Public Sub DeleteEntry(id As Guid)
+        Dim list = Load(Of AddressbookEntry)("Entries")
+        list.RemoveAll(Function(e) e.Id = id)
+        Save("Entries", list)
+    End Sub
+
+    ''' <summary>
+    ''' The first group, with an empty Id, stands for all entries (no group); the stored groups
+    ''' follow it.
+    ''' </summary>
+    Public Function GetGroupEntries() As List(Of AddressbookGroupEntry)
+        Dim list As New List(Of AddressbookGroupEntry)
+        list.Add(New AddressbookGroupEntry With {.Id = Guid.Empty, .Name = "Alle"})
+        list.AddRange(Load(Of AddressbookGroupEntry)("Groups"))
+        Return list
+    End Function
+
+    Public Sub InsertGroup(groupEntry As AddressbookGroupEntry)
+        Dim list = Load(Of AddressbookGroupEntry)("Groups")
+        list.Add(groupEntry)
+        Save("Groups", list)
+    End Sub
+
+    Public Sub UpdateGroup(groupEntry As AddressbookGroupEntry)
+        Dim list = Load(Of AddressbookGroupEntry)("Groups")
+        Dim index = list.FindIndex(Function(g) g.Id = groupEntry.Id)
+        If index >= 0 Then
+            list(index) = groupEntry
+            Save("Groups", list)
+        End If
+    End Sub
+
+    Public Sub DeleteGroup(id As Guid)
+        Dim list = Load(Of AddressbookGroupEntry)("Groups")
+        list.RemoveAll(Function(g) g.Id = id)
+        Save("Groups", list)
+    End Sub
+
+    ''' <summary>
+    ''' Entries of the group are kept and go back to no group.
+    ''' </summary>
+    Public Sub DeleteGroupFromEntries(id As Guid)
+        Dim list = Load(Of AddressbookEntry)("Entries")
+        For Each entry In list.Where(Function(e) e.GroupId = id)
+            entry.GroupId = Guid.Empty
+        Next
+        Save("Entries", list)
+    End Sub
+
+    ''' <summary>
+    ''' A missing or unreadable value gives an empty list; the failure is logged.
+    ''' </summary>
+    Private Function Load(Of T)(name As String) As List(Of T)
+        Try
+            Dim data = CStr(My.Computer.Registry.GetValue(KeyName, name, String.Empty))
+            If Not String.IsNullOrWhiteSpace(data) Then
+                Return CType(XmlService.XMLDeSerialize(Of List(Of T))(data), List(Of T))
+            End If
+        Catch ex As Exception
+            If _logger.IsErrorEnabled Then _logger.Error("Exception", ex)
+        End Try
+        Return New List(Of T)
+    End Function
+
+    Private Sub Save(Of T)(name As String, list As List(Of T))
+        My.Computer.Registry.SetValue(KeyName, name, XmlService.XMLSerialize(list), Microsoft.Win32.RegistryValueKind.String)
+    End Sub
+
+End Class
