@@ -48,6 +48,12 @@ End Class
   <DataMember> Public Property Description As String
   <DataMember> Public Property Address As String
   <DataMember> Public Property Send As Boolean
+  <DataMember> Public Property Recipient As String
+  <DataMember> Public Property Sender As String
+  <DataMember> Public Property Subject As String
+  <DataMember> Public Property BodyText As String
+  <DataMember> Public Property BodyHtml As String
+  <DataMember> Public Property Data As Definitions.DataEnum
 End Class
 
 <Serializable, DataContract> Public Class EmailServer
