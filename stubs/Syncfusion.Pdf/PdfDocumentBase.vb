@@ -135,6 +135,12 @@ Namespace Syncfusion.Pdf
             _index = index
         End Sub
 
+        Public ReadOnly Property Graphics As Global.Syncfusion.Pdf.Graphics.PdfGraphics
+            Get
+                Return New Global.Syncfusion.Pdf.Graphics.PdfGraphics(_owner, _index)
+            End Get
+        End Property
+
         Public Property Rotation As PdfPageRotateAngle
             Get
                 Return CType((((_owner.Inner.Pages(_index).Rotate \ 90) Mod 4) + 4) Mod 4, PdfPageRotateAngle)
