@@ -144,6 +144,26 @@ Public Class PdfService
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Stamps the time of sending and the provider's job id onto every page, as proof of
+    ''' delivery for the copy printer and the archive copy. The stamped document replaces pdf.
+    ''' </summary>
+    Public Shared Sub StampFile(ByRef pdf As Byte(), ByVal jobId As String)
+        SyncfusionLicenseProvider.RegisterLicense(SFKEY)
+        Dim text = String.Format("Versendet am {0} Uhr - Auftrags-ID: {1}", DateTime.Now.ToString("dd.MM.yyyy HH:mm"), jobId)
+        Using document As PdfLoadedDocument = New PdfLoadedDocument(pdf)
+            Dim font As New Graphics.PdfStandardFont(Graphics.PdfFontFamily.Helvetica, 8)
+            For i As Integer = 0 To document.Pages.Count - 1
+                document.Pages(i).Graphics.DrawString(text, font, Graphics.PdfBrushes.Black, New System.Drawing.PointF(20, 10))
+            Next
+            Using stream As New MemoryStream()
+                document.Save(stream)
+                document.Close()
+                pdf = stream.ToArray()
+            End Using
+        End Using
+    End Sub
+
     Public Shared Sub RotatePage(ByVal pdf As String, ByVal page As Integer)
         Dim tmp = Path.Combine(Path.GetTempPath, "empty.pdf")
         If (File.Exists(tmp)) Then

@@ -36,14 +36,27 @@ Public Class StorageService
     End Sub
 
     ''' <summary>
-    ''' Only [Collecting] is created here. [Queue] has to exist in the database file already.
-    ''' Any failure, including failing to open the file, is swallowed, so construction never
-    ''' throws from here.
+    ''' Creates the database file when it is missing, then [Queue] and [Collecting]. Any failure,
+    ''' including failing to open the file, is swallowed, so construction never throws from here.
     ''' </summary>
     Private Sub UpgradeStructure()
         Try
             Using conn As SqlCeConnection = GetConnection()
+                If Not System.IO.File.Exists(_database) Then
+                    System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(_database))
+                    Using engine As New SqlCeEngine(conn.ConnectionString)
+                        engine.CreateDatabase()
+                    End Using
+                End If
                 conn.Open()
+
+                ' CREATE TABLE throws when [Queue] already exists, and this catch swallows it.
+                Try
+                    Using command As New SqlCeCommand("CREATE TABLE [Queue] ([Id] UNIQUEIDENTIFIER NOT NULL PRIMARY KEY, [CreatedAt] DATETIME, [Threaded] BIT, [Failed] BIT, [Complete] BIT, [Disabled] BIT, [RetryCount] INT, [RetryAt] DATETIME, [JobId] NVARCHAR(255), [Username] NVARCHAR(255), [JobData] NTEXT);", conn)
+                        command.ExecuteNonQuery()
+                    End Using
+                Catch ex As Exception
+                End Try
 
                 ' CREATE TABLE throws when [Collecting] already exists, and this catch
                 ' swallows it. The primary key and index below therefore run only on the first
