@@ -24,10 +24,10 @@ Namespace Syncfusion.Windows.PdfViewer
             End Get
         End Property
 
-        ''' <summary>Text of page pageIndex (0-based), line by line in content order.</summary>
-        Public Function ExtractText(pageIndex As Integer, ByRef textLines As Pdf.TextLines) As String
+        ''' <summary>Text of page pageNumber (counted from 1, as its caller counts pages), line by line in content order.</summary>
+        Public Function ExtractText(pageNumber As Integer, ByRef textLines As Pdf.TextLines) As String
             textLines = New Pdf.TextLines
-            Return UglyToad.PdfPig.DocumentLayoutAnalysis.TextExtractor.ContentOrderTextExtractor.GetText(_doc.GetPage(pageIndex + 1))
+            Return UglyToad.PdfPig.DocumentLayoutAnalysis.TextExtractor.ContentOrderTextExtractor.GetText(_doc.GetPage(pageNumber))
         End Function
 
         Public Property PrintFromPage As Integer
