@@ -695,6 +695,9 @@ Namespace PrintServer
         Private ActiveField As Boolean
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private AddressField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private BodyHtmlField As String
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
@@ -708,7 +711,13 @@ Namespace PrintServer
         Private DataField As DataEnum
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private DescriptionField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private RecipientField As String
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private SendField As Boolean
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private SenderField As String
@@ -734,6 +743,19 @@ Namespace PrintServer
                 If (Me.ActiveField.Equals(value) <> true) Then
                     Me.ActiveField = value
                     Me.RaisePropertyChanged("Active")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property Address() As String
+            Get
+                Return Me.AddressField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.AddressField, value) <> true) Then
+                    Me.AddressField = value
+                    Me.RaisePropertyChanged("Address")
                 End If
             End Set
         End Property
@@ -780,6 +802,19 @@ Namespace PrintServer
         End Property
         
         <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property Description() As String
+            Get
+                Return Me.DescriptionField
+            End Get
+            Set
+                If (Object.ReferenceEquals(Me.DescriptionField, value) <> true) Then
+                    Me.DescriptionField = value
+                    Me.RaisePropertyChanged("Description")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
         Public Property Recipient() As String
             Get
                 Return Me.RecipientField
@@ -788,6 +823,19 @@ Namespace PrintServer
                 If (Object.ReferenceEquals(Me.RecipientField, value) <> true) Then
                     Me.RecipientField = value
                     Me.RaisePropertyChanged("Recipient")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property Send() As Boolean
+            Get
+                Return Me.SendField
+            End Get
+            Set
+                If (Me.SendField.Equals(value) <> true) Then
+                    Me.SendField = value
+                    Me.RaisePropertyChanged("Send")
                 End If
             End Set
         End Property

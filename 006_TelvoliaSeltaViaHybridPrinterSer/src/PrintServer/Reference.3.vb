@@ -352,6 +352,9 @@ Namespace PrintServer
         Private ConfigField As Boolean
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private ContingentPriceField As Boolean
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private DeMailField As Boolean
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
@@ -397,6 +400,19 @@ Namespace PrintServer
                 If (Me.ConfigField.Equals(value) <> true) Then
                     Me.ConfigField = value
                     Me.RaisePropertyChanged("Config")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property ContingentPrice() As Boolean
+            Get
+                Return Me.ContingentPriceField
+            End Get
+            Set
+                If (Me.ContingentPriceField.Equals(value) <> true) Then
+                    Me.ContingentPriceField = value
+                    Me.RaisePropertyChanged("ContingentPrice")
                 End If
             End Set
         End Property

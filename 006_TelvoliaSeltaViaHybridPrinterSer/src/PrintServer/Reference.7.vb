@@ -632,7 +632,7 @@ Namespace PrintServer
     End Enum
     
     ''' <summary>
-    ''' Only the six declared values, 0 to 5, can be serialized. Combinations are not allowed
+    ''' Only the seven declared values, 0 to 6, can be serialized. Combinations are not allowed
     ''' because this enum is not marked Flags.
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0"),  _
@@ -657,6 +657,9 @@ Namespace PrintServer
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
         EveryPageBack = 5
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Never = 6
     End Enum
     
     ''' <summary>
@@ -766,52 +769,77 @@ Namespace PrintServer
         ".Definitions")>  _
     Public Enum PrintModeEnum
         
-        ''' <summary>
-        ''' A zero value is written on the wire as Settings.
-        ''' </summary>
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        Settings = 0
-        
-        ''' <summary>
-        ''' 24 sets bits 8 and 16, and neither has a member of its own. So 8 or 16 alone cannot be
-        ''' serialized, only the full 24 can. Declaration order does not matter because every value
-        ''' is explicit.
-        ''' </summary>
-        <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        OnlineBrief = 24
+        None = 0
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        Letter = 1
+        EasyPrint = 0
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Print = 1
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        Hybridbrief = 1
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        TRUNK_CHANNEL = 1
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
         Fax = 2
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        Email = 4
+        EMail = 4
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        Store = 32
+        ElectronigSignature = 8
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        Certified = 64
+        SIGNED_TRANSPORT = 8
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        CertifiedReply = 128
+        EBRIEF = 16
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        Sms = 256
+        SignEPost = 24
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        SmsOadc = 512
+        PostDeliver = 64
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        DeMail = 1024
+        SmsPremium = 256
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
-        DeMailCertified = 2048
+        O2Sms = 256
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        SmsStandard = 512
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        SipgateSms = 512
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        DeMailSend = 1024
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        DeMailExtern = 1024
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        DeMailConfirmedSend = 2048
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        DeMailIntern = 2048
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
         DataSafe = 4096
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        SwisscomSign = 8192
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        CopyPrinter = 16384
+        
+        <System.Runtime.Serialization.EnumMemberAttribute()>  _
+        COPY_PRINTER = 16384
         
         <System.Runtime.Serialization.EnumMemberAttribute()>  _
         Circular = 65536

@@ -359,6 +359,9 @@ Namespace PrintServer
         Private IgnoreConsolidatedConsignmentField As Boolean
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+        Private IsOptimizeEnabledField As Boolean
+        
+        <System.Runtime.Serialization.OptionalFieldAttribute()>  _
         Private PostManagerField As PostManager
         
         <System.Runtime.Serialization.OptionalFieldAttribute()>  _
@@ -774,6 +777,19 @@ Namespace PrintServer
                 If (Me.IgnoreConsolidatedConsignmentField.Equals(value) <> true) Then
                     Me.IgnoreConsolidatedConsignmentField = value
                     Me.RaisePropertyChanged("IgnoreConsolidatedConsignment")
+                End If
+            End Set
+        End Property
+        
+        <System.Runtime.Serialization.DataMemberAttribute()>  _
+        Public Property IsOptimizeEnabled() As Boolean
+            Get
+                Return Me.IsOptimizeEnabledField
+            End Get
+            Set
+                If (Me.IsOptimizeEnabledField.Equals(value) <> true) Then
+                    Me.IsOptimizeEnabledField = value
+                    Me.RaisePropertyChanged("IsOptimizeEnabled")
                 End If
             End Set
         End Property

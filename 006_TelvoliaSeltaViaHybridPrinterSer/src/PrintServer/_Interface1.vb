@@ -71,6 +71,9 @@ Partial Public Class Result
     Private IgnoreConsolidatedConsignmentField As System.Nullable(Of Boolean)
     
     <System.Runtime.Serialization.OptionalFieldAttribute()>  _
+    Private OptimizeField As System.Nullable(Of Boolean)
+    
+    <System.Runtime.Serialization.OptionalFieldAttribute()>  _
     Private PostManagerField As PostManager1
     
     <System.Runtime.Serialization.OptionalFieldAttribute()>  _
@@ -303,6 +306,19 @@ Partial Public Class Result
             If (Me.IgnoreConsolidatedConsignmentField.Equals(value) <> true) Then
                 Me.IgnoreConsolidatedConsignmentField = value
                 Me.RaisePropertyChanged("IgnoreConsolidatedConsignment")
+            End If
+        End Set
+    End Property
+    
+    <System.Runtime.Serialization.DataMemberAttribute()>  _
+    Public Property Optimize() As System.Nullable(Of Boolean)
+        Get
+            Return Me.OptimizeField
+        End Get
+        Set
+            If (Me.OptimizeField.Equals(value) <> true) Then
+                Me.OptimizeField = value
+                Me.RaisePropertyChanged("Optimize")
             End If
         End Set
     End Property
