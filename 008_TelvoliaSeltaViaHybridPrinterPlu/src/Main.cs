@@ -226,7 +226,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 try
                 {
                     _logger.Debug("Loading advertising dialog");
-                    var dlg = new AdvertisingJobWindow();
+                    var dlg = new AdvertisingJobForm();
                     dlg.UserShown += HideLoading;
                     dlg.SetSettings(s);
                     dlg.ShowDialog();
