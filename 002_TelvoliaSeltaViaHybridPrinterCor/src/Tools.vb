@@ -121,7 +121,7 @@ Public Module Tools
                             settings.Copies.Color = .Copies.Color
                             If .Copies.Count.HasValue Then settings.Copies.Count = .Copies.Count.Value
                             If .Copies.FontSize.HasValue Then settings.Copies.FontSize = .Copies.FontSize.Value
-                            settings.Copies.Text = settings.Copies.Text
+                            settings.Copies.Text = .Copies.Text
                         Else
                             ' An inactive copies block also resets the count to zero.
                             settings.Copies.Count = 0
