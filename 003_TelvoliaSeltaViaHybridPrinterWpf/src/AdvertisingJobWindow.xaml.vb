@@ -295,7 +295,7 @@ Partial Public Class AdvertisingJobForm
         End Using
     End Sub
 
-    Private Sub _pd_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles _pd.PrintPage
+    Private Sub _pd_PrintPage(sender As Object, e As System.Drawing.Printing.PrintPageEventArgs) Handles _pd.PrintPage
         ' The image is drawn unscaled at the top-left of the page margins.
         e.Graphics.DrawImage(_screenImage, e.MarginBounds.Left, e.MarginBounds.Top)
     End Sub

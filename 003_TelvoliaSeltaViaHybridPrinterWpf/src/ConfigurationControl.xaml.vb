@@ -71,7 +71,7 @@ Public Class ConfigurationControl
 
     Private Sub AddHandleInitControl(userControl As Object)
         _threadsRunning += 1
-        Threading.ThreadPool.QueueUserWorkItem(AddressOf HandleInitControl, userControl)
+        System.Threading.ThreadPool.QueueUserWorkItem(AddressOf HandleInitControl, userControl)
     End Sub
 
     Private Sub ChildIsBusy(sender As Object, e As EventArgs)
