@@ -37,7 +37,8 @@ Namespace System.Data.SqlServerCe
         End Function
 
         ''' <summary>The SQL Server forms the given statements use and SQLite lacks: TOP n, GetDate(),
-        ''' ROWGUIDCOL, and a primary key added by ALTER TABLE (made a unique index).</summary>
+        ''' ROWGUIDCOL, a primary key added by ALTER TABLE (made a unique index), and text columns that
+        ''' compare without case, as SQL Server Compact's do.</summary>
         Friend Shared Function ToSqlite(sql As String) As String
             Dim top = Regex.Match(sql, "^\s*SELECT\s+TOP\s*\(?\s*(\d+)\s*\)?\s+", RegexOptions.IgnoreCase)
             If top.Success Then
@@ -45,6 +46,7 @@ Namespace System.Data.SqlServerCe
             End If
             sql = Regex.Replace(sql, "^\s*ALTER\s+TABLE\s+(\S+)\s+ADD\s+CONSTRAINT\s+(\S+)\s+PRIMARY\s+KEY\s*(\([^)]*\))", "CREATE UNIQUE INDEX $2 ON $1 $3", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "\s+ROWGUIDCOL\b", "", RegexOptions.IgnoreCase)
+            sql = Regex.Replace(sql, "\b(NVARCHAR\s*\(\s*\d+\s*\)|NTEXT)", "$1 COLLATE NOCASE", RegexOptions.IgnoreCase)
             ' Local time in the text form Mono.Data.Sqlite stores DateTime values in, so the two compare.
             Return Regex.Replace(sql, "\bGETDATE\s*\(\s*\)", "strftime('%Y-%m-%d %H:%M:%f', 'now', 'localtime')", RegexOptions.IgnoreCase)
         End Function
