@@ -40,12 +40,13 @@ Namespace Global.Telvolia.SeltaVia.Hybrid.Printer.Core.Definitions
     End Enum
 
     ''' <summary>
-    ''' The channels BMService tests a job's PrintModeEnum channel for, with the values of the
-    ''' PrintModeEnum members they stand for.
+    ''' The channels BMService tests a job's PrintModeEnum channel for. Fax is PrintModeEnum's fax
+    ''' bit. Printing with a custom file name has no PrintModeEnum member: it is a bit of its own that
+    ''' no PrintModeEnum value carries, so a plain letter (Print) keeps its file name in the messages.
     ''' </summary>
     Public Enum Channel
         Fax = PrintModeEnum.Fax
-        Print_With_CustomFilename = PrintModeEnum.Print
+        Print_With_CustomFilename = 32768
     End Enum
 
     ''' <summary>

@@ -581,7 +581,7 @@ Public Class BMService
 
             Next
 
-            _notifyList.Clear()
+            _notifyList.RemoveAll(Function(_element) _element.Username = username)
 
         End SyncLock
 
