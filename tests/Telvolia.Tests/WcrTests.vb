@@ -18,7 +18,7 @@ Public Class WcrTests
     End Class
 
     ' One line of text per line of the given text, small enough that a whole block fits one page.
-    Private Shared Function Pdf(text As String) As Byte()
+    Friend Shared Function Pdf(text As String) As Byte()
         If GlobalFontSettings.FontResolver Is Nothing Then GlobalFontSettings.FontResolver = New DejaVuFonts
         Dim doc As New PdfDocument
         Dim page = doc.AddPage()

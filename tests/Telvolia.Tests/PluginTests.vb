@@ -1,0 +1,57 @@
+Imports System.IO
+Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Definitions
+Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Model
+Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Services
+Imports Telvolia.SeltaVia.Hybrid.Printer.Server.Service
+Imports Wcr = Telvolia.SeltaVia.Hybrid.Common.Wcr
+Imports Xunit
+
+''' <summary>
+''' The helper's (008 Main.Run) silent path for one PDF argument, step by step as Run takes it, against the print
+''' server as ServerTests hosts it (paused, so the job stays as it arrived).
+''' </summary>
+<Collection("Server")>
+Public Class PluginTests
+    Implements IClassFixture(Of ServerHost)
+
+    Private ReadOnly _server As IBMService
+
+    Public Sub New(host As ServerHost)
+        _server = host.Server
+        _server.PauseSending()
+    End Sub
+
+    <Fact>
+    Public Sub ATaggedPdfReachesThePrintServerWithTheTagsRecipientsAndOptions()
+        ' Not in the temp folder itself: OptimizePdf writes its copy there under the file's own name.
+        Dim file = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "plugin")).FullName, Guid.NewGuid().ToString("N") & ".pdf")
+        IO.File.WriteAllBytes(file, WcrTests.Pdf("<BriefManager><Testmode>True</Testmode><Optimize>True</Optimize>" & vbLf &
+            "<Printing><Duplex>True</Duplex></Printing>" & vbLf &
+            "<Email><Active>True</Active><Recipient>kunde@example.org</Recipient><Subject>Rechnung 4711</Subject></Email>" & vbLf &
+            "<Copies><Active>True</Active><Count>2</Count><Text>Kopie</Text></Copies></BriefManager>"))
+        IO.File.WriteAllText(file & ".xml", "<BriefManager><Fax><Active>True</Active><Recipient>0049301234567</Recipient></Fax></BriefManager>")
+
+        ' Run with the file alone: no /SENDTO, the tags of the PDF, then of its sidecar, ShowSettings off.
+        Dim s = SettingsService.Load(String.Empty)
+        s.DeleteSource = True
+        Tools.HandleWcrResult(Wcr.WcrService.Instance.Recognize(IO.File.ReadAllBytes(file)), s)
+        Tools.HandleWcrResult(Wcr.WcrService.Instance.Recognize(IO.File.ReadAllText(file & ".xml")), s)
+        s.Username = Tools.GetWindowsUsername()
+        Assert.False(s.ShowSettings OrElse s.Signature.Active)
+        Assert.True(s.IsOptimizeEnabled)
+        Dim optimized = PdfService.OptimizePdf(file)
+        Assert.False(String.IsNullOrWhiteSpace(optimized))
+        Assert.True(TelvoliaService.Instance.SendJob(s, optimized, PrintModeEnum.EasyPrint).Success)
+
+        Dim job = _server.GetPrintQueueEntries().Single(Function(j) j.SourceFile = optimized)
+        Assert.Equal(PrintModeEnum.EasyPrint, job.Channel)
+        With job.Settings
+            Assert.Equal({"kunde@example.org", "Rechnung 4711", "0049301234567", "Kopie"},
+                         {.EmailRecipient.Recipient, .EmailRecipient.Subject, .FaxTransport.Recipient, .Copies.Text})
+            Assert.Equal(2, .Copies.Count)
+            Assert.True(.EmailRecipient.Active AndAlso .FaxTransport.Active AndAlso .Copies.Active AndAlso .Printing.Duplex AndAlso .Testmode AndAlso .DeleteSource)
+        End With
+        Assert.True(_server.DisablePrintJob(job.Id) AndAlso _server.DeletePrintJob(job.Id))
+    End Sub
+
+End Class
