@@ -20,6 +20,8 @@ Public Class ControllerTests
     Private ReadOnly _user As String = Tools.GetWindowsUsername()
 
     Public Sub New(host As ServerHost)
+        ' No message loop runs here: a WinForms context on the test thread would hold WCF replies back (Mono).
+        WindowsFormsSynchronizationContext.AutoInstall = False
         _server = host.Server
         _server.SaveSettings(New ServerSettings With {.PrintInterval = 500, .MaxThreads = 3})
     End Sub

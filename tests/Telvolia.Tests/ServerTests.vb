@@ -28,9 +28,13 @@ Public Class ServerHost
         _found = Server.GetSettings()
     End Sub
 
+    ''' <summary>Opened with no synchronization context, as the daemon's service thread opens it.</summary>
     Public Sub Start()
+        Dim context = Threading.SynchronizationContext.Current
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
         _host = New ServiceHost(GetType(BMService), _factory.Endpoint.Address.Uri)
         _host.Open()
+        Threading.SynchronizationContext.SetSynchronizationContext(context)
     End Sub
 
     ''' <summary>Pausing first stops the closed host's service from sending.</summary>
