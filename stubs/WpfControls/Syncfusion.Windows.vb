@@ -51,7 +51,6 @@ Namespace Syncfusion.Windows.PdfViewer
         Public Property EnableRedactionTool As Boolean = True
         Public Property EnableLayers As Boolean = True
         Public Property IsBookmarkEnabled As Boolean = True
-        Public Property IsManipulationEnabled As Boolean = True
         Public Property IsTextSearchEnabled As Boolean = True
         Public ReadOnly Property PageCount As Integer
         Public ReadOnly Property CurrentPage As Integer

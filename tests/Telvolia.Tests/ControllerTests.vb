@@ -98,12 +98,7 @@ Public Class ControllerTests
 
     ''' <summary>A job of the Windows user without an account, so that sending it fails.</summary>
     Private Function Queue(channel As PrintModeEnum) As PrintJob
-        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".pdf")
-        Using doc As New PdfSharp.Pdf.PdfDocument()
-            doc.AddPage()
-            doc.Save(file)
-        End Using
-        Return New PrintJob With {.Channel = channel, .SourceFile = file, .Settings = New Settings With {.Username = _user, .PresetName = "Vorlage"}}
+        Return New PrintJob With {.Channel = channel, .SourceFile = MakePdf(), .Settings = New Settings With {.Username = _user, .PresetName = "Vorlage"}}
     End Function
 
     ''' <summary>The user's queue as Module1.Spooler_GetEntries hands it to the spooler window.</summary>

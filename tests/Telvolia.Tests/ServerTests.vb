@@ -178,13 +178,4 @@ Public Class ServerTests
         Return settings
     End Function
 
-    Private Shared Function MakePdf() As String
-        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".pdf")
-        Using doc As New PdfSharp.Pdf.PdfDocument()
-            doc.AddPage()
-            doc.Save(file)
-        End Using
-        Return file
-    End Function
-
 End Class

@@ -94,15 +94,4 @@ Public Class ServicesTests
         End Using
     End Sub
 
-    Private Shared Function MakePdf(pages As Integer) As String
-        Dim file = Path.GetTempFileName()
-        Using doc As New PdfSharp.Pdf.PdfDocument()
-            For i = 1 To pages
-                doc.AddPage()
-            Next
-            doc.Save(file)
-        End Using
-        Return file
-    End Function
-
 End Class
