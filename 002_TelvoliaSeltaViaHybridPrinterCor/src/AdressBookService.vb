@@ -6,8 +6,6 @@ Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Model
 ''' </summary>
 Public Class AdressBookService
 
-    Private Shared _logger As log4net.ILog = log4net.LogManager.GetLogger(GetType(AdressBookService))
-
     Private Shared _instance As New Lazy(Of AdressBookService)(Function() New AdressBookService())
 
     Public Shared ReadOnly Property Instance As AdressBookService
@@ -97,23 +95,12 @@ Public Class AdressBookService
         Save("Entries", list)
     End Sub
 
-    ''' <summary>
-    ''' A missing or unreadable value gives an empty list; the failure is logged.
-    ''' </summary>
     Private Function Load(Of T)(name As String) As List(Of T)
-        Try
-            Dim data = CStr(My.Computer.Registry.GetValue(KeyName, name, String.Empty))
-            If Not String.IsNullOrWhiteSpace(data) Then
-                Return CType(XmlService.XMLDeSerialize(Of List(Of T))(data), List(Of T))
-            End If
-        Catch ex As Exception
-            If _logger.IsErrorEnabled Then _logger.Error("Exception", ex)
-        End Try
-        Return New List(Of T)
+        Return LoadRegistryList(Of T)(KeyName, name)
     End Function
 
     Private Sub Save(Of T)(name As String, list As List(Of T))
-        My.Computer.Registry.SetValue(KeyName, name, XmlService.XMLSerialize(list), Microsoft.Win32.RegistryValueKind.String)
+        SaveRegistryList(KeyName, name, list)
     End Sub
 
 End Class

@@ -7,8 +7,6 @@ Imports Telvolia.SeltaVia.Hybrid.Printer.Core.Model
 ''' </summary>
 Public Class PresetService
 
-    Private Shared _logger As log4net.ILog = log4net.LogManager.GetLogger(GetType(PresetService))
-
     Private Shared _instance As New Lazy(Of PresetService)(Function() New PresetService())
 
     Public Shared ReadOnly Property Instance As PresetService
@@ -62,27 +60,15 @@ Public Class PresetService
         Save(New List(Of Preset))
     End Sub
 
-    ''' <summary>
-    ''' A missing or unreadable value gives an empty list; the failure is logged.
-    ''' </summary>
     Private Function Load() As List(Of Preset)
-        Try
-            Dim data = CStr(My.Computer.Registry.GetValue(KeyName, "Presets", String.Empty))
-            If Not String.IsNullOrWhiteSpace(data) Then
-                Return CType(XmlService.XMLDeSerialize(Of List(Of Preset))(EncryptionService.Decrypt(data, "")), List(Of Preset))
-            End If
-        Catch ex As Exception
-            If _logger.IsErrorEnabled Then _logger.Error("Exception", ex)
-        End Try
-        Return New List(Of Preset)
+        Return LoadRegistryList(Of Preset)(KeyName, "Presets", "")
     End Function
 
     ''' <summary>
     ''' The whole list is encrypted, as the presets hold the account and SMTP passwords.
     ''' </summary>
     Private Sub Save(list As List(Of Preset))
-        Dim data = EncryptionService.Encrypt(XmlService.XMLSerialize(list), "")
-        My.Computer.Registry.SetValue(KeyName, "Presets", data, Microsoft.Win32.RegistryValueKind.String)
+        SaveRegistryList(KeyName, "Presets", list, "")
     End Sub
 
 End Class

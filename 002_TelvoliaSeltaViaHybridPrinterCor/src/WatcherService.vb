@@ -200,24 +200,16 @@ Public Class WatcherService
     ''' No timer runs after loading, so the stored running and paused flags are cleared.
     ''' </summary>
     Private Function Load() As List(Of Watcher)
-        Try
-            Dim data = CStr(My.Computer.Registry.GetValue(KeyName, "Entries", String.Empty))
-            If Not String.IsNullOrWhiteSpace(data) Then
-                Dim list = CType(XmlService.XMLDeSerialize(Of List(Of Watcher))(data), List(Of Watcher))
-                For Each w In list
-                    w.IsRunning = False
-                    w.IsPaused = False
-                Next
-                Return list
-            End If
-        Catch ex As Exception
-            If _logger.IsErrorEnabled Then _logger.Error("Exception", ex)
-        End Try
-        Return New List(Of Watcher)
+        Dim list = LoadRegistryList(Of Watcher)(KeyName, "Entries")
+        For Each w In list
+            w.IsRunning = False
+            w.IsPaused = False
+        Next
+        Return list
     End Function
 
     Private Sub Save()
-        My.Computer.Registry.SetValue(KeyName, "Entries", XmlService.XMLSerialize(_entries.ToList()), Microsoft.Win32.RegistryValueKind.String)
+        SaveRegistryList(KeyName, "Entries", _entries.ToList())
     End Sub
 
 End Class

@@ -47,4 +47,27 @@ Public Module XmlService
 
    End Function
 
+   ''' <summary>
+   ''' A list kept as one XML value in the registry, encrypted with the passphrase when one is given.
+   ''' A missing or unreadable value gives an empty list; the failure is logged.
+   ''' </summary>
+   Friend Function LoadRegistryList(Of t)(key As String, name As String, Optional passphrase As String = Nothing) As List(Of t)
+      Try
+         Dim data = CStr(My.Computer.Registry.GetValue(key, name, String.Empty))
+         If Not String.IsNullOrWhiteSpace(data) Then
+            If passphrase IsNot Nothing Then data = EncryptionService.Decrypt(data, passphrase)
+            Return CType(XMLDeSerialize(Of List(Of t))(data), List(Of t))
+         End If
+      Catch ex As Exception
+         log4net.LogManager.GetLogger(GetType(XmlService)).Error("Exception", ex)
+      End Try
+      Return New List(Of t)
+   End Function
+
+   Friend Sub SaveRegistryList(Of t)(key As String, name As String, list As List(Of t), Optional passphrase As String = Nothing)
+      Dim data = XMLSerialize(list)
+      If passphrase IsNot Nothing Then data = EncryptionService.Encrypt(data, passphrase)
+      My.Computer.Registry.SetValue(key, name, data, Microsoft.Win32.RegistryValueKind.String)
+   End Sub
+
 End Module
