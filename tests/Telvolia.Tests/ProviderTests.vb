@@ -13,6 +13,12 @@ Public Class ProviderTests
 
     Private ReadOnly _service As TelvoliaService = TelvoliaService.Instance
 
+    Public Sub New()
+        ' SendAdvertisingJob shows a tray balloon; with no message loop here, a WinForms context it
+        ' installed on the test thread would hold later WCF replies back (Mono).
+        Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False
+    End Sub
+
     <Fact>
     Public Sub AuthenticateStoresTheAccountsListsAndRefusesAWrongPassword()
         Assert.True(_service.Authenticate(Login("kunde", "geheim")))
