@@ -64,6 +64,7 @@ Public Class SafeTransferInputWindow
     End Sub
 
     Private Sub Button_Click_Ok(sender As Object, e As RoutedEventArgs)
+        Settings.DataSafe.Recipient = EmailInputTextBox.Text
         ' Only valid when the window was opened with ShowDialog.
         Me.DialogResult = True
         Me.Close()

@@ -67,11 +67,11 @@ Public Class SimpleDialog
         RaiseEvent UserShown()
     End Sub
 
-    Private Sub SimpleLogonUserControl_LoginSuccess()
+    Private Sub SimpleLogonUserControl_LoginSuccess() Handles ctlLogon.LoginSuccess
         ' Collapsing the logon control uncovers the print control beneath it.
         ctlLogon.Visibility = Visibility.Collapsed
     End Sub
-    Private Sub SimpleLogonUserControl_LoginError(message As String)
+    Private Sub SimpleLogonUserControl_LoginError(message As String) Handles ctlLogon.LoginError
 
     End Sub
 
