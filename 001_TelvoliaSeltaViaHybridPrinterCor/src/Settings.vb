@@ -196,7 +196,7 @@ Public Class Settings
         End Set
     End Property
 
-    Private _showSettings As Boolean = False
+    Private _showSettings As Boolean = True
     <DataMember>
     Public Property ShowSettings As Boolean
         Get

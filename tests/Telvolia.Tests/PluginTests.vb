@@ -31,13 +31,16 @@ Public Class PluginTests
             "<Copies><Active>True</Active><Count>2</Count><Text>Kopie</Text></Copies></BriefManager>"))
         IO.File.WriteAllText(file & ".xml", "<BriefManager><Fax><Active>True</Active><Recipient>0049301234567</Recipient></Fax></BriefManager>")
 
-        ' Run with the file alone: no /SENDTO, the tags of the PDF, then of its sidecar, ShowSettings off.
+        ' Run with the file alone: no /SENDTO, the tags of the PDF, then of its sidecar. A fresh install opens
+        ' PrintDialog; stored settings with ShowSettings off take the silent path followed here.
         Dim s = SettingsService.Load(String.Empty)
+        Assert.True(s.ShowSettings)
+        s.ShowSettings = False
         s.DeleteSource = True
         Tools.HandleWcrResult(Wcr.WcrService.Instance.Recognize(IO.File.ReadAllBytes(file)), s)
         Tools.HandleWcrResult(Wcr.WcrService.Instance.Recognize(IO.File.ReadAllText(file & ".xml")), s)
         s.Username = Tools.GetWindowsUsername()
-        Assert.False(s.ShowSettings OrElse s.Signature.Active)
+        Assert.False(s.Signature.Active)
         Assert.True(s.IsOptimizeEnabled)
         Dim optimized = PdfService.OptimizePdf(file)
         Assert.False(String.IsNullOrWhiteSpace(optimized))

@@ -15,6 +15,7 @@ Public Class ServicesTests
         settings.Authentication.Password = "geheim"
         settings.AccessKey = "zugang"
         settings.Testmode = True
+        settings.ShowSettings = False
         Try
             SettingsService.Save(settings)
 
@@ -29,6 +30,8 @@ Public Class ServicesTests
             Assert.Equal("geheim", loaded.Authentication.Password)
             Assert.Equal("zugang", loaded.AccessKey)
             Assert.True(loaded.Testmode)
+            ' Stored with the print dialog off: the helper's silent path stays.
+            Assert.False(loaded.ShowSettings)
         Finally
             Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Contoso Software\Hybrid\" & name, False)
         End Try
