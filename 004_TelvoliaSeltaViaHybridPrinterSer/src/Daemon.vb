@@ -42,6 +42,7 @@ Public Class Daemon
     <MTAThread()> _
     <System.Diagnostics.DebuggerNonUserCode()> _
     Shared Sub Main()
+        log4net.Config.XmlConfigurator.Configure()
         Dim ServicesToRun() As System.ServiceProcess.ServiceBase
 
         ServicesToRun = New System.ServiceProcess.ServiceBase() {New Daemon()}

@@ -18,6 +18,7 @@ Module Module1
     Private mtx As Threading.Mutex
 
     Public Sub Main()
+        log4net.Config.XmlConfigurator.Configure()
         Try
             Dim createdNew As Boolean
             ' The mutex is named after the assembly, so only one controller per session gets

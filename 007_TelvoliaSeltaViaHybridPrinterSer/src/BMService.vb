@@ -25,6 +25,8 @@ Public Class BMService
         _logger.InfoFormat("Initializing service with version => {0}", My.Application.Info.Version.ToString)
 
         _telvoliaService = TelvoliaService.Instance
+        ' For Mono, whose WCF reads the client configuration without a lock: the first client is made here, before two workers can send at once.
+        Call New HybridService.BriefManagerSoapClient().Close()
 
         'init the db
         _storageService = StorageService.Instance

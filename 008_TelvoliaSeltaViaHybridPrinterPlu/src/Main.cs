@@ -70,6 +70,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
         [STAThread]
         public static void Run(string[] args)
         {
+            XmlConfigurator.Configure();
             // licensing
             _logger.Debug("licensing syncfusion 25.1");
 #pragma warning disable CA1416
