@@ -68,7 +68,8 @@ Public Class ServerTests
         _server.PauseSending()
         Dim settings = Login("tester", "geheim")
         Assert.True(TelvoliaService.Instance.SendJob(settings, MakePdf(), PrintModeEnum.Print).Success)
-        Assert.Empty(Assert.Single(_server.GetPrintQueueEntriesByUsername(settings.Username)).JobId)
+        Dim queued = Assert.Single(_server.GetPrintQueueEntriesByUsername(settings.Username))
+        Assert.Empty(queued.JobId)
 
         _host.Stop()
         Try
@@ -77,6 +78,8 @@ Public Class ServerTests
         Finally
             _host.Start()
         End Try
+        ' The queue is the machine's: a print server started later would send what a test leaves in it.
+        Assert.True(_server.DisablePrintJob(queued.Id) AndAlso _server.DeletePrintJob(queued.Id))
     End Sub
 
     <Fact>
@@ -111,6 +114,7 @@ Public Class ServerTests
         Assert.True(_server.ResetPrintJob(failed.Id))
         Assert.False(Entry(refused).Failed)
         Assert.False(_server.ResetPrintJob(failed.Id))
+        Assert.True(_server.DisablePrintJob(failed.Id) AndAlso _server.DeletePrintJob(failed.Id))
     End Sub
 
     <Fact>
@@ -133,6 +137,7 @@ Public Class ServerTests
         Assert.True(_server.DeletePrintJob(job.Id))
         Assert.Empty(_server.GetPrintQueueEntriesByUsername(job.Settings.Username))
         Assert.False(File.Exists(job.SourceFile))
+        Assert.True(_server.DisablePrintJob(other.Id) AndAlso _server.DeletePrintJob(other.Id))
 
         Dim unknown = Guid.NewGuid().ToString()
         Assert.False(_server.DisablePrintJob(unknown) OrElse _server.EnablePrintJob(unknown) OrElse _server.ResetPrintJob(unknown) OrElse _server.DeletePrintJob(unknown))
