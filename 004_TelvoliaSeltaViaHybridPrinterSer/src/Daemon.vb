@@ -77,7 +77,8 @@ Public Class Daemon
             If _logger.IsDebugEnabled Then
                 _logger.Debug("Creating service host")
             End If
-            _host = New ServiceHost(GetType(BMService),
+            ' The singleton is handed in for Mono, which creates a singleton only on the first call.
+            _host = New ServiceHost(New BMService(),
                                     uri)
 
             If _logger.IsDebugEnabled Then

@@ -83,6 +83,44 @@ Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub TheDaemonSendsWhatWasLeftQueuedWhenItStartsWithNoCall()
+        _server.PauseSending()
+        Dim letter = Queue(Login("tester", "geheim"))
+        _host.Stop()
+        Dim daemon As New StartedDaemon()
+        Try
+            daemon.Start()
+            ' Read from the queue itself: a call to the daemon would create a service made on the first call.
+            Dim until = DateTime.Now.AddSeconds(15), sent As PrintJob
+            Do
+                Threading.Thread.Sleep(100)
+                sent = StorageService.Instance.GetEntries(letter.Settings.Username).Single()
+            Loop Until sent.Complete OrElse sent.Failed OrElse DateTime.Now > until
+            Assert.True(sent.Complete, sent.ErrMessage)
+            Assert.NotEmpty(sent.JobId)
+        Finally
+            daemon.Stop()
+            _host.Start()
+        End Try
+    End Sub
+
+    ''' <summary>The print server's daemon, started and stopped as the service control manager does; stopping pauses its service first.</summary>
+    Private Class StartedDaemon
+        Inherits Telvolia.SeltaVia.Hybrid.Printer.Server.HostDaemon.Daemon
+
+        Public Sub Start()
+            OnStart(Nothing)
+        End Sub
+
+        Public Sub [Stop]()
+            Using factory As New ChannelFactory(Of IBMService)("BMService", New EndpointAddress("http://localhost:55777/BMService"))
+                factory.CreateChannel().PauseSending()
+            End Using
+            OnStop()
+        End Sub
+    End Class
+
+    <Fact>
     Public Sub TimerSendsInsideWorkingHoursWhileNotPausedAndARefusedJobFails()
         _server.SaveSettings(New ServerSettings With {.PrintInterval = 100, .WorkStart = Date.MinValue, .WorkEnd = Date.MinValue})
         Dim letter = Queue(Login("tester", "geheim"))
