@@ -28,13 +28,30 @@ Public Class ServerHost
         _found = Server.GetSettings()
     End Sub
 
-    ''' <summary>Opened with no synchronization context, as the daemon's service thread opens it.</summary>
     Public Sub Start()
-        Dim context = Threading.SynchronizationContext.Current
-        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
-        _host = New ServiceHost(GetType(BMService), _factory.Endpoint.Address.Uri)
-        _host.Open()
-        Threading.SynchronizationContext.SetSynchronizationContext(context)
+        OnOwnThread(Sub()
+                        _host = New ServiceHost(GetType(BMService), _factory.Endpoint.Address.Uri)
+                        _host.Open()
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a host's start on a thread of its own, as the daemon's service thread runs it: with no synchronization context,
+    ''' and apart from the tests' threads, because Mono's ServiceHost.Open leaves an open transaction on its thread, which
+    ''' queue connections opened there would join and hold locked.
+    ''' </summary>
+    Public Shared Sub OnOwnThread(start As Action)
+        Dim failure As Exception = Nothing
+        Dim thread As New Threading.Thread(Sub()
+                                               Try
+                                                   start()
+                                               Catch ex As Exception
+                                                   failure = ex
+                                               End Try
+                                           End Sub)
+        thread.Start()
+        thread.Join()
+        If failure IsNot Nothing Then Throw failure
     End Sub
 
     ''' <summary>Pausing first stops the closed host's service from sending.</summary>
@@ -89,7 +106,7 @@ Public Class ServerTests
         _host.Stop()
         Dim daemon As New StartedDaemon()
         Try
-            daemon.Start()
+            ServerHost.OnOwnThread(AddressOf daemon.Start)
             ' Read from the queue itself: a call to the daemon would create a service made on the first call.
             Dim until = DateTime.Now.AddSeconds(15), sent As PrintJob
             Do
