@@ -108,11 +108,7 @@ Public Class ServerTests
         Try
             ServerHost.OnOwnThread(AddressOf daemon.Start)
             ' Read from the queue itself: a call to the daemon would create a service made on the first call.
-            Dim until = DateTime.Now.AddSeconds(15), sent As PrintJob
-            Do
-                Threading.Thread.Sleep(100)
-                sent = StorageService.Instance.GetEntries(letter.Settings.Username).Single()
-            Loop Until sent.Complete OrElse sent.Failed OrElse DateTime.Now > until
+            Dim sent = WaitDone(Function() StorageService.Instance.GetEntries(letter.Settings.Username).Single(), 15)
             Assert.True(sent.Complete, sent.ErrMessage)
             Assert.NotEmpty(sent.JobId)
         Finally
@@ -223,9 +219,14 @@ Public Class ServerTests
     End Function
 
     Private Function WaitDone(job As PrintJob) As PrintJob
-        Dim until = DateTime.Now.AddSeconds(30)
+        Return WaitDone(Function() Entry(job), 30)
+    End Function
+
+    ''' <summary>Reads a job until it is complete or failed, or the seconds have passed.</summary>
+    Private Shared Function WaitDone(read As Func(Of PrintJob), seconds As Integer) As PrintJob
+        Dim until = DateTime.Now.AddSeconds(seconds)
         Do
-            Dim e = Entry(job)
+            Dim e = read()
             If e.Complete OrElse e.Failed OrElse DateTime.Now > until Then Return e
             Threading.Thread.Sleep(100)
         Loop
