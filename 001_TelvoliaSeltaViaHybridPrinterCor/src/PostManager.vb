@@ -13,6 +13,7 @@ Public Class PostManager
     ''' Raised before the new value is stored, so a handler reading the property still sees the old
     ''' value.
     ''' </summary>
+    <NonSerialized>
     Public Event Changed()
 
     Private _costObjectType0 As String = String.Empty
