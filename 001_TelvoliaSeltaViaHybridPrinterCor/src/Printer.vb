@@ -8,6 +8,7 @@ Imports System.Runtime.Serialization
 ''' </summary>
 <Serializable(), DataContract()> Public Class Printer
   Implements INotifyPropertyChanged
+  <NonSerialized()> _
   Public Event Changed()
   ''' <summary>
   ''' Deserialization skips this initializer, so a message without Copies yields 0 copies, not 1.
