@@ -10,7 +10,7 @@ Imports System.ComponentModel
 Public Class Signature
     Implements INotifyPropertyChanged
 
-    Public Event Changed()
+    <NonSerialized()> Public Event Changed()
 
     Private _image As Byte() = Nothing
     Private _data As Byte() = Nothing
