@@ -506,8 +506,8 @@ Namespace Hybrid
             signature.Name = Me._Order.Signature?.Name
             signature.Position = Me._Order.Signature?.Position
             signature.Tag = Me._Order.Signature?.Tag
-            signature.Type = CType(Me._Order.Signature?.Type, Int32)
-            signature.Zoom = CType(Me._Order.Signature?.Zoom, Int32)
+            signature.Type = CType(Me._Order.Signature?.Type, Int32?)
+            signature.Zoom = CType(Me._Order.Signature?.Zoom, Int32?)
 
             Return signature
 
