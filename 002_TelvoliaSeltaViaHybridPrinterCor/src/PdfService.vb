@@ -15,11 +15,12 @@ Public Class PdfService
 
 
     Public Shared Function GetSignerPosition(ByVal pdf As String, ByVal tag As String) As SignatureSigner
+        Dim viewer As PdfDocumentView = Nothing
         Try
             Dim sig As SignatureSigner = Nothing
             SyncfusionLicenseProvider.RegisterLicense(SFKEY)
 
-            Dim viewer As New PdfDocumentView
+            viewer = New PdfDocumentView
 
             viewer.Load(pdf)
 
@@ -52,6 +53,10 @@ Public Class PdfService
             Return sig
         Catch ex As Exception
             _logger.Error("Exception", ex)
+        Finally
+            If viewer IsNot Nothing Then
+                viewer.Unload(True)
+            End If
         End Try
         Return Nothing
     End Function
@@ -61,6 +66,9 @@ Public Class PdfService
     Public Shared Function OptimizePdf(ByVal file As String) As String
         Dim info As New FileInfo(file)
         Dim tempFile = Path.Combine(Path.GetTempPath, info.Name)
+        If String.Equals(Path.GetFullPath(tempFile), info.FullName, StringComparison.OrdinalIgnoreCase) Then
+            tempFile = Path.Combine(Path.GetTempPath, Path.GetRandomFileName() & info.Extension)
+        End If
         If IO.File.Exists(tempFile) Then
             IO.File.Delete(tempFile)
         End If

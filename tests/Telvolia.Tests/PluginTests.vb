@@ -23,8 +23,8 @@ Public Class PluginTests
 
     <Fact>
     Public Sub ATaggedPdfReachesThePrintServerWithTheTagsRecipientsAndOptions()
-        ' Not in the temp folder itself: OptimizePdf writes its copy there under the file's own name.
-        Dim file = Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "plugin")).FullName, Guid.NewGuid().ToString("N") & ".pdf")
+        ' In the temp folder itself, where OptimizePdf writes its copy.
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".pdf")
         IO.File.WriteAllBytes(file, WcrTests.Pdf("<BriefManager><Testmode>True</Testmode><Optimize>True</Optimize>" & vbLf &
             "<Printing><Duplex>True</Duplex></Printing>" & vbLf &
             "<Email><Active>True</Active><Recipient>kunde@example.org</Recipient><Subject>Rechnung 4711</Subject></Email>" & vbLf &
