@@ -20,6 +20,8 @@ Public Class PersistentService
 
     Private _locked As Boolean = False
 
+    Private ReadOnly _gate As New Object
+
     Private _list As List(Of PrintJob)
 
     Private _timer As System.Timers.Timer
@@ -126,6 +128,7 @@ Public Class PersistentService
             Return _list
 
         Catch ex As Exception
+            If _logger.IsErrorEnabled Then _logger.Error("Exception", ex)
 
         Finally
             UnLock()
@@ -192,6 +195,7 @@ Public Class PersistentService
 
     Private Sub HandleTimer()
         If AutoSave > 0 Then
+            If _timer IsNot Nothing Then _timer.Dispose()
             ' Minutes to milliseconds, e.g. AutoSave 5 gives 300000.
             _timer = New Timers.Timer(AutoSave * 60 * 1000)
             AddHandler _timer.Elapsed, AddressOf SaveToFileTimer
@@ -199,16 +203,23 @@ Public Class PersistentService
         Else
             If Not _timer Is Nothing Then
                 _timer.Dispose()
+                _timer = Nothing
             End If
         End If
     End Sub
 
     Private Sub WaitWhileLocked()
-        ' Polls every 100 ms until the current holder calls UnLock.
-        While _locked
+        ' Polls every 100 ms until the current holder calls UnLock, then takes the flag.
+        Do
+            SyncLock _gate
+                If Not _locked Then
+                    _locked = True
+                    Return
+                End If
+            End SyncLock
             Threading.Thread.Sleep(100)
             If _logger.IsDebugEnabled Then _logger.Debug("Waiting for unlock")
-        End While
+        Loop
     End Sub
 
     ''' <summary>
@@ -223,7 +234,7 @@ Public Class PersistentService
         End If
 
         Try
-            If _lastSaveDate >= _lastLoadDate OrElse override Then
+            If _lastSaveDate >= _lastLoadDate OrElse override OrElse _list Is Nothing Then
                 _lastLoadDate = Date.Now
 
                 Dim s = File.ReadAllText(FullFilename)
@@ -234,7 +245,9 @@ Public Class PersistentService
                     If (_list IsNot Nothing) Then
                         'Replacing
                         SyncLock _list
-                            _list = XmlService.XMLDeSerialize(Of List(Of PrintJob))(s)
+                            Dim loaded = XmlService.XMLDeSerialize(Of List(Of PrintJob))(s)
+                            _list.Clear()
+                            _list.AddRange(loaded)
                         End SyncLock
                     Else
                         _list = XmlService.XMLDeSerialize(Of List(Of PrintJob))(s)
@@ -243,7 +256,7 @@ Public Class PersistentService
                     If (_list IsNot Nothing) Then
                         'Replacing
                         SyncLock _list
-                            _list = New List(Of PrintJob)
+                            _list.Clear()
                         End SyncLock
                     Else
                         _list = New List(Of PrintJob)
@@ -267,6 +280,7 @@ Public Class PersistentService
             SaveToFile(sender, e)
         Catch ex As Exception
             If _logger.IsErrorEnabled Then _logger.Error("Exception", ex)
+            If _timer IsNot Nothing Then _timer.Start()
         Finally
             UnLock()
         End Try
