@@ -30,15 +30,19 @@ Public Class SignService
     Public Function Authenticate(settings As Settings) As Boolean
         Try
             Dim response As CheckAuth_Response
-            ' Using disposes the proxy even when the call throws, so Close below only runs on
-            ' the normal path.
-            Using proxy As httpSignSoapClient = CreateProxy()
+            ' Close only runs on the normal path; when the call or Close throws, the proxy is
+            ' aborted and the original exception goes on to the handlers below.
+            Dim proxy As httpSignSoapClient = CreateProxy()
+            Try
                 response = proxy.CheckAuth(CreateProxyAuthentication(New Model.Credential() With {
                     .Username = settings.SignTransport.Username,
                     .Password = settings.SignTransport.Password
                 }))
                 proxy.Close()
-            End Using
+            Catch
+                proxy.Abort()
+                Throw
+            End Try
             If response Is Nothing Then
                 Throw New ApplicationException("no valid response from service")
             End If
@@ -69,13 +73,17 @@ Public Class SignService
     Public Function GetContingent(settings As Settings) As Double
         Try
             Dim response As GetContingent_Response
-            Using proxy As httpSignSoapClient = CreateProxy()
+            Dim proxy As httpSignSoapClient = CreateProxy()
+            Try
                 response = proxy.GetContingent(CreateProxyAuthentication(New Model.Credential() With {
                     .Username = settings.SignTransport.Username,
                     .Password = settings.SignTransport.Password
                 }))
                 proxy.Close()
-            End Using
+            Catch
+                proxy.Abort()
+                Throw
+            End Try
             If response Is Nothing Then
                 Throw New ApplicationException("no valid response from service")
             End If
