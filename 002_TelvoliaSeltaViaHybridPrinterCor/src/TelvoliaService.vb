@@ -155,6 +155,8 @@ Public Class TelvoliaService
             ' The balloon appears only for an accepted job. msg shows the gross and net price from
             ' the service calculation.
             Dim bingo As New System.Windows.Forms.NotifyIcon With {.Icon = My.Resources.program_logo_cc_sizes, .Visible = True}
+            AddHandler bingo.BalloonTipClosed, Sub() bingo.Dispose()
+            AddHandler bingo.BalloonTipClicked, Sub() bingo.Dispose()
             bingo.ShowBalloonTip(1000, "BriefManager - Auftrag angenommen", msg, System.Windows.Forms.ToolTipIcon.Info)
 
         Catch ex As Exception
@@ -653,7 +655,13 @@ Public Class TelvoliaService
                                         If channel = PrintModeEnum.Circular AndAlso Not settings.Circular.Attachments Then Exit For
                                         If String.IsNullOrWhiteSpace(eanhang.PostManagerId) Then
                                             _logger.InfoFormat("Adding attachment to printing file => {0}", eanhang.File)
-                                            b = PdfService.Merge(file, eanhang.File)
+                                            Dim mergeFile As String = IO.Path.GetTempFileName
+                                            Try
+                                                IO.File.WriteAllBytes(mergeFile, b)
+                                                b = PdfService.Merge(mergeFile, eanhang.File)
+                                            Finally
+                                                IO.File.Delete(mergeFile)
+                                            End Try
                                         End If
                                     Next
                                 End If
@@ -849,7 +857,7 @@ Public Class TelvoliaService
             ' recipient at all, this exception is raised.
             If result Is Nothing Then Throw New ApplicationException("no valid response from service")
             If result.Result.ErrorNumber <> 0 Then Throw New ApplicationException(String.Format("{0} ({1})", result.Result.ErrorMessage, result.Result.ErrorCode))
-            Return New SendJobResult
+            Return New SendJobResult With {.Success = Not String.IsNullOrWhiteSpace(result.JobId), .JobId = result.JobId, .Price = result.Price, .PriceVat = result.PriceVAT, .Contingent = result.Contingent}
         Catch ex As ApplicationException
             Throw
         Catch ex As Exception

@@ -88,7 +88,7 @@ Public Class ProviderTests
         AddHandler _service.SendingTo, handler
         Dim before = _service.GetContingent(settings).Contingent
         Try
-            _service.SendJobSms(settings, recipients)
+            Assert.True(_service.SendJobSms(settings, recipients).Success)
         Finally
             RemoveHandler _service.SendingTo, handler
         End Try
