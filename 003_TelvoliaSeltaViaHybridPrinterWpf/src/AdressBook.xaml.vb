@@ -146,6 +146,7 @@ Public Class AddressBookWindow : Inherits Window : Implements INotifyPropertyCha
     Next
 
     Me.AdressbookEntries = New ListCollectionView(entries)
+    HandleFilter()
   End Sub
 
   Private Sub SearchTextChanged(sender As Object, e As TextChangedEventArgs)
@@ -214,7 +215,9 @@ Public Class AddressBookWindow : Inherits Window : Implements INotifyPropertyCha
 
   Private Sub DataGrid_MouseDoubleClick_1(sender As Object, e As MouseButtonEventArgs)
     ' A double click accepts the current selection as if Übernehmen were pressed.
-    Me.DialogResult = True
+    If Me.AdressBookEntry IsNot Nothing Then
+      Me.DialogResult = True
+    End If
     e.Handled = True
   End Sub
 
