@@ -262,15 +262,22 @@ Partial Public Class AdvertisingJobForm
         ' ; Create a new bitmap image.
         ' ; Create a copy of the screen contents in a bitmap form
 
-        Using bmp As New Bitmap(CInt(Width), CInt(Height))
+        Dim toDevice = PresentationSource.FromVisual(Me).CompositionTarget.TransformToDevice
+        Dim pxWidth As Integer = CInt(Width * toDevice.M11)
+        Dim pxHeight As Integer = CInt(Height * toDevice.M22)
+
+        Using bmp As New Bitmap(pxWidth, pxHeight)
             Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bmp)
 
                 ' Copies the screen region at the window's position and size, so whatever covers
                 ' the window there is captured too.
-                g.CopyFromScreen(CInt(Left), CInt(Top), 0, 0, New System.Drawing.Size(CInt(Width), CInt(Height)))
+                g.CopyFromScreen(CInt(Left * toDevice.M11), CInt(Top * toDevice.M22), 0, 0, New System.Drawing.Size(pxWidth, pxHeight))
             End Using
             ' A copy is kept because bmp is disposed at the end of the Using, while PrintPage
             ' needs the image later.
+            If _screenImage IsNot Nothing Then
+                _screenImage.Dispose()
+            End If
             _screenImage = New Bitmap(bmp)
         End Using
 
