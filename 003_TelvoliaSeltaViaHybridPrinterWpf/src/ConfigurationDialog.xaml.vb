@@ -290,6 +290,7 @@ Public Class ConfigurationDialog
 
             If Not result.HasValue OrElse result.Value Then
                 Me.Close()
+                Return
             End If
         End If
 
