@@ -21,7 +21,7 @@ Public Class DeliveryPostCreateWindow
             ' The icon is loaded from the embedded resource. Any failure is swallowed, so the
             ' window keeps its default icon.
             Using stream As Stream = Application.GetResourceStream(New Uri("pack://application:,,,/" & "Telvolia.Printer.Wpf" & ";component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = BitmapFrame.Create(stream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.Default)
+                Me.Icon = BitmapFrame.Create(stream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.OnLoad)
                 stream.Dispose()
             End Using
         Catch ex As Exception
