@@ -30,8 +30,8 @@ Public Class DragFileWindow
                         End If
 
                         Dim fi As New FileInfo(filePath)
-                        ' The comparison is case-sensitive, so "A.PDF" is rejected.
-                        If fi.Extension <> ".pdf" Then
+                        ' The comparison ignores case, so "A.PDF" is accepted.
+                        If Not String.Equals(fi.Extension, ".pdf", StringComparison.OrdinalIgnoreCase) Then
                             valid = False
                             Exit For
                         End If
