@@ -17,7 +17,7 @@ Public Class EmailValidationRule
     End Function
 
     Public Function IsEmail(email As String) As Boolean
-        Static rgx As New Regex("^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$")
+        Static rgx As New Regex("^[a-zA-Z0-9+]([\w\.+-]*[a-zA-Z0-9+])?@[a-zA-Z0-9][\w\.-]*[a-zA-Z0-9]\.[a-zA-Z][a-zA-Z\.]*[a-zA-Z]$")
         Return rgx.IsMatch(email)
     End Function
 End Class
