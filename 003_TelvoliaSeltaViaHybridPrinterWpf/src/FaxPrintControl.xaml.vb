@@ -29,6 +29,7 @@ Partial Public Class FaxPrintPanel
 
     Private _countries As New ObjectModel.ObservableCollection(Of String)
     Private _selectedCountry As String = String.Empty
+    Private _readingRecipient As Boolean = False
 
     Public Property SelectedCountry As String
         Get
@@ -58,8 +59,13 @@ Partial Public Class FaxPrintPanel
                 End If
                 For Each item In Countries
                     If tmpVar.StartsWith(item) Then
-                        tmpVar = tmpVar.Replace(item, "")
-                        Me.FaxCountry.SelectedValue = item
+                        tmpVar = tmpVar.Substring(item.Length)
+                        _readingRecipient = True
+                        Try
+                            Me.FaxCountry.SelectedValue = item
+                        Finally
+                            _readingRecipient = False
+                        End Try
                         Exit For
                     End If
                 Next
@@ -223,9 +229,9 @@ Partial Public Class FaxPrintPanel
 
     Private Sub FaxCountry_SelectionChanged_1(sender As Object, e As SelectionChangedEventArgs)
         ' SelectionChanged can fire while InitializeComponent runs, because FaxCountry is
-        ' connected before txtRecipient. After that, a country change stores the current number
-        ' again with the new prefix.
-        If txtRecipient IsNot Nothing Then
+        ' connected before txtRecipient. After that, a country change not made by the Recipient
+        ' getter stores the current number again with the new prefix.
+        If txtRecipient IsNot Nothing AndAlso Not _readingRecipient Then
             Recipient = txtRecipient.Text
         End If
     End Sub
