@@ -133,7 +133,7 @@ Public Class SignatureControl
             signature.Save(stream, Imaging.ImageFormat.Png)
             ' The PNG bytes become Image, which enables the Use command and, through the binding,
             ' shows the signature.
-            Me.Image = stream.GetBuffer()
+            Me.Image = stream.ToArray()
         End Using
         Me.Signing = False
         ' CanExecute is not tied to these property changes, so the requery makes the buttons
@@ -145,7 +145,12 @@ Public Class SignatureControl
             End Sub)
     End Sub
 
+    Private Sub GetSignatureControl_Unloaded(sender As Object, e As RoutedEventArgs) Handles Me.Unloaded
+        _signatureService = Nothing
+    End Sub
+
     Private Sub GetSignatureControl_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+        _signatureService = SignatureService.Instance
         ' Without a pad, Cancel is raised at once so the host can close the panel.
         If Not _hasSignPad Then
             MsgBox("Sie benötigen ein Signatur-Pad um diese Funktion zu nutzen!", MsgBoxStyle.Critical, "BriefManager - Unterschrift")
