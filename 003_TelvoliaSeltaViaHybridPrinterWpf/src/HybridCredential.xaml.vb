@@ -52,8 +52,6 @@ Public Class HybridCredentialControl
 
         _telvoliaService = TelvoliaService.Instance
 
-        AddHandler _telvoliaService.MySettingsChanged, AddressOf MySettings_Changed
-
         ' Binding validation errors bubble up from child fields; counting them here drives
         ' IsInError.
         Me.AddHandler(System.Windows.Controls.Validation.ErrorEvent, New RoutedEventHandler(AddressOf OnErrorEvent))
@@ -233,8 +231,14 @@ Public Class HybridCredentialControl
     ''' commands at once.
     ''' </summary>
     Private Sub HybridCredential_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
+        RemoveHandler _telvoliaService.MySettingsChanged, AddressOf MySettings_Changed
+        AddHandler _telvoliaService.MySettingsChanged, AddressOf MySettings_Changed
         CheckUsername()
         CheckPassword()
+    End Sub
+
+    Private Sub HybridCredential_Unloaded(sender As Object, e As RoutedEventArgs) Handles Me.Unloaded
+        RemoveHandler _telvoliaService.MySettingsChanged, AddressOf MySettings_Changed
     End Sub
 
     Private Sub SetBusy(message As String)
