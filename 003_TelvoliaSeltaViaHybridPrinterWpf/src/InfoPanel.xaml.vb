@@ -206,6 +206,8 @@ Public Class InfoPanel
                             Else
                                 input.Settings.PostManager = inputSettings.PostManager
                             End If
+                        Else
+                            inputCheckPostManager = False
                         End If
                     End If
 
