@@ -155,7 +155,7 @@ Partial Public Class PdfPreviewPanel
                                                   RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("PdfPages"))
                                                   ' Moves to the page after the one that was current
                                                   ' when the work started, so page 3 becomes 4.
-                                                  PdfPage = e.Result + 1
+                                                  If e.Error Is Nothing Then PdfPage = e.Result + 1
                                                   LoadThumbnails()
 
                                                   RaiseEvent UnBusy()
@@ -185,10 +185,12 @@ Partial Public Class PdfPreviewPanel
                                                   ' that page no longer exists: removing page 5 of 5
                                                   ' shows the new last page 4, while removing page 2
                                                   ' of 5 stays on 2.
-                                                  If PdfPages < e.Result Then
-                                                      PdfPage = PdfPages
-                                                  Else
-                                                      PdfPage = e.Result
+                                                  If e.Error Is Nothing Then
+                                                      If PdfPages < e.Result Then
+                                                          PdfPage = PdfPages
+                                                      Else
+                                                          PdfPage = e.Result
+                                                      End If
                                                   End If
 
                                                   LoadThumbnails()
