@@ -172,7 +172,8 @@ Partial Public Class PresetConfigurationControl
                 Exit Sub
             End If
 
-            Dim p As New Preset With {.Name = objWin.Result, .Settings = Settings}
+            Dim p As New Preset With {.Name = objWin.Result, .Settings = New Settings()}
+            SettingsService.SetSettings(p.Settings, Settings)
             _presetService.InsertPreset(p)
             LoadPresets()
             Preset = p
@@ -209,7 +210,7 @@ Partial Public Class PresetConfigurationControl
         If objWin.ShowDialog() Then
             Dim presetObject As Object = _presetService.GetPresetByName(objWin.Result)
 
-            If Not presetObject Is Nothing Then
+            If Not presetObject Is Nothing AndAlso objWin.Result <> Preset.Name Then
                 MsgBox("schon vorhanden", MsgBoxStyle.Critical, "Voreinstellung umbennen")
                 Exit Sub
             End If
