@@ -180,7 +180,7 @@ Public Class PrintDialog
         If result <> MsgBoxResult.No Then
             Try
                 If Me._settings.DeleteSource Then
-                    IO.File.Delete(Me._file)
+                    IO.File.Delete(Me._original_file)
                 End If
             Catch ex As Exception
                 _logger.Error("Exception while deleting source file on cancel", ex)
@@ -637,9 +637,10 @@ Public Class PrintDialog
                                              SetBusy("Optimiere PDF-Dokument")
                                              Dim bw As BackgroundWorker = DirectCast(sender, BackgroundWorker)
                                              ' MergeProgress is a shared event. It is removed on
-                                             ' the normal path and before the empty-result throw,
+                                             ' every path, including exceptions,
                                              ' so handlers do not pile up across runs.
                                              AddHandler PdfService.MergeProgress, AddressOf HandleMergeProgress
+                                             Try
                                              Me.CancelButtonVisibility = Visibility.Visible
                                              Dim result = PdfService.OptimizePdf(Me._original_file)
                                              e.Result = result
@@ -659,7 +660,9 @@ Public Class PrintDialog
                                                  e.Cancel = True
                                                  Me._cancel_merger = False
                                              End If
+                                             Finally
                                              RemoveHandler PdfService.MergeProgress, AddressOf HandleMergeProgress
+                                             End Try
                                          End Sub
         AddHandler Me._bw_merger.RunWorkerCompleted, Sub(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
                                                          Me.CancelButtonVisibility = Visibility.Collapsed
