@@ -64,7 +64,7 @@ Public Class PrintDialogCollectingWindow
         End Get
         Set(value As String)
             _collection_name = value
-            RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("Collections"))
+            RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("CollectionName"))
         End Set
     End Property
 
