@@ -488,6 +488,8 @@ Public Class PrintDialog2
 
         _initWatch = New Stopwatch()
         _initWatch.Start()
+        ' Held until every control below has been queued.
+        Interlocked.Increment(_threadsRunning)
 
         RaiseEvent Initializing()
 
@@ -498,6 +500,7 @@ Public Class PrintDialog2
         RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("HasPostManager"))
         RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("HasDeMail"))
 
+        RemoveHandler AddAttachmentPrintControl1.AttachmentsCopiesChanged, AddressOf AttachmentsCopiesChanged
         AddHandler AddAttachmentPrintControl1.AttachmentsCopiesChanged, AddressOf AttachmentsCopiesChanged
         AddHandleInitControl(OptionPrint1)
         AddHandleInitControl(CircularJobPrintSmallControl1)
@@ -526,6 +529,11 @@ Public Class PrintDialog2
             AddHandleInitControl(EmailPrintControl1)
             AddHandleInitControl(SmsSendControl1)
             AddHandleInitControl(FaxPrintControl1)
+        End If
+
+        If (Interlocked.Decrement(_threadsRunning) = 0) Then
+            _initWatch.Stop()
+            RaiseEvent InitializingComplete(_initWatch.Elapsed)
         End If
     End Sub
 
