@@ -128,15 +128,20 @@ Public Class SfPdfPreviewControl
     Private Sub AddEmptyPage()
         ' DoWork runs on a thread-pool thread, so Busy handlers here are called off the UI thread
         ' and must dispatch any UI work themselves.
+        Dim page As Integer = sfViewer.CurrentPage
         Dim bw As New System.ComponentModel.BackgroundWorker
         AddHandler bw.DoWork, Sub(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs)
                                   RaiseEvent Busy("Füge leere Seite ein")
                                   ' The page number is kept in Result so the completion handler
                                   ' can return to it after the reload.
-                                  e.Result = sfViewer.CurrentPage
-                                  PdfService.AddEmptyPage(_file, sfViewer.CurrentPage)
+                                  e.Result = page
+                                  PdfService.AddEmptyPage(_file, page)
                               End Sub
         AddHandler bw.RunWorkerCompleted, Sub(sender As Object, e As RunWorkerCompletedEventArgs)
+                                              If e.Error IsNot Nothing Then
+                                                  RaiseEvent Busy("")
+                                                  Return
+                                              End If
                                               ' The File string is unchanged, so the
                                               ' DocumentSource binding would not reload. Unload
                                               ' then Load makes the viewer read the edited file.
@@ -154,13 +159,18 @@ Public Class SfPdfPreviewControl
         bw.RunWorkerAsync()
     End Sub
     Private Sub RotateCurrentPage()
+        Dim page As Integer = sfViewer.CurrentPage
         Dim bw As New System.ComponentModel.BackgroundWorker
         AddHandler bw.DoWork, Sub(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs)
                                   RaiseEvent Busy("Drehe aktuelle Seite")
-                                  e.Result = sfViewer.CurrentPage
-                                  PdfService.RotatePage(_file, sfViewer.CurrentPage)
+                                  e.Result = page
+                                  PdfService.RotatePage(_file, page)
                               End Sub
         AddHandler bw.RunWorkerCompleted, Sub(sender As Object, e As RunWorkerCompletedEventArgs)
+                                              If e.Error IsNot Nothing Then
+                                                  RaiseEvent Busy("")
+                                                  Return
+                                              End If
                                               sfViewer.Unload()
                                               sfViewer.Load(File)
                                               SetFileSize()
@@ -175,13 +185,18 @@ Public Class SfPdfPreviewControl
     End Sub
 
     Private Sub RemoveCurrentPage()
+        Dim page As Integer = sfViewer.CurrentPage
         Dim bw As New System.ComponentModel.BackgroundWorker
         AddHandler bw.DoWork, Sub(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs)
                                   RaiseEvent Busy("Entferne aktuelle Seite")
-                                  e.Result = sfViewer.CurrentPage
-                                  PdfService.RemovePage(_file, sfViewer.CurrentPage)
+                                  e.Result = page
+                                  PdfService.RemovePage(_file, page)
                               End Sub
         AddHandler bw.RunWorkerCompleted, Sub(sender As Object, e As RunWorkerCompletedEventArgs)
+                                              If e.Error IsNot Nothing Then
+                                                  RaiseEvent Busy("")
+                                                  Return
+                                              End If
                                               sfViewer.Unload()
                                               sfViewer.Load(File)
                                               RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("File"))
