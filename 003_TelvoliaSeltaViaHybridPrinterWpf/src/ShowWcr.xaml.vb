@@ -324,7 +324,7 @@ Public Class ShowWcr
     Private Sub ShowWcr_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         Try
             Using stream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Icon = System.Windows.Media.Imaging.BitmapFrame.Create(stream, System.Windows.Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, System.Windows.Media.Imaging.BitmapCacheOption.Default)
+                Icon = System.Windows.Media.Imaging.BitmapFrame.Create(stream, System.Windows.Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, System.Windows.Media.Imaging.BitmapCacheOption.OnLoad)
                 stream.Dispose()
             End Using
         Catch ex As Exception
