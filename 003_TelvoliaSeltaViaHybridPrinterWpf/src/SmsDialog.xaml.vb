@@ -73,6 +73,7 @@ Partial Public Class SmsDialog
         Dim backgroundWorker As New BackgroundWorker
         AddHandler backgroundWorker.DoWork, AddressOf SendSms
         AddHandler backgroundWorker.RunWorkerCompleted, AddressOf SendSmsCompleted
+        IsBusy = True
         backgroundWorker.RunWorkerAsync()
         e.Handled = True
     End Sub
