@@ -182,7 +182,7 @@ Public Class SpoolerWindow
 
     Private _closing As Boolean = False
     ''' <summary>
-    ''' Runs on a thread-pool thread, so collection changes below go through the dispatcher. The
+    ''' Ticks arrive on a thread-pool thread, so the refresh itself runs on the dispatcher. The
     ''' timer is stopped while a refresh runs so ticks never overlap. Errors are swallowed so the
     ''' timer keeps going.
     ''' </summary>
@@ -193,13 +193,13 @@ Public Class SpoolerWindow
                 Return
             End If
             _updater.Stop()
-            HandleEntries()
+            Me.Dispatcher.Invoke(Sub() HandleEntries(), System.Windows.Threading.DispatcherPriority.Normal)
         Catch ex As Exception
 
         Finally
-            ' Restarted unless the window is closing; a stopped timer stays stopped only because
-            ' of this check.
-            If Not _closing Then
+            ' Restarted unless the window is closing or auto-update is off; a stopped timer stays
+            ' stopped only because of this check.
+            If Not _closing AndAlso Settings.AutoUpdate Then
                 _updater.Start()
             End If
         End Try
@@ -368,11 +368,12 @@ Public Class SpoolerWindow
     Private Sub GridEntries_PreviewExecuted_1(sender As Object, e As ExecutedRoutedEventArgs)
 
         If e.Command Is DataGrid.DeleteCommand Then
-            ' When the dialog is confirmed, Handled is True, so the grid does not remove the row
-            ' itself. The row goes away through the refresh after DeleteEntry.
+            ' Handled is always True, so the grid does not remove the row itself. The row goes
+            ' away through the refresh after DeleteEntry.
             If Not Me.Entry.Threaded Then
-                e.Handled = DeleteEntryAction()
+                DeleteEntryAction()
             End If
+            e.Handled = True
         End If
 
     End Sub
