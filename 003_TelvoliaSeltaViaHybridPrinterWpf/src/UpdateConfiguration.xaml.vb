@@ -68,9 +68,10 @@ Public Class UpdateConfiguration
     ''' allowed.
     ''' </summary>
     Private Sub CheckCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
-        ' On error the busy state is cleared without any message to the user.
+        ' On error the busy state is cleared and the user is told that the check failed.
         If e.Error IsNot Nothing Then
             RaiseEvent IsBusy(False, String.Empty)
+            MsgBox("Die Suche nach Aktualisierungen ist fehlgeschlagen." & vbCrLf & e.Error.Message, vbExclamation, "BriefManager - Aktualisierung")
             Return
         End If
         If CType(e.Result, UpdateInfo).Available Then
