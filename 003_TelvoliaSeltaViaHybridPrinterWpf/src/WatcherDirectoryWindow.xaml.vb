@@ -45,7 +45,7 @@ Public Class WatcherDirectoryWindow
     Private Sub WatcherDirectoryWindow_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         Try
             Using iconStream = System.Windows.Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Icon = Media.Imaging.BitmapFrame.Create(iconStream, Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, Media.Imaging.BitmapCacheOption.Default)
+                Icon = Media.Imaging.BitmapFrame.Create(iconStream, Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, Media.Imaging.BitmapCacheOption.OnLoad)
                 iconStream.Dispose()
             End Using
         Catch ex As Exception
