@@ -131,11 +131,14 @@ Public Class WatcherWindow
         'Set Icon
         Try
             Using iconStream As Stream = Application.GetResourceStream(New System.Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = BitmapFrame.Create(iconStream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.Default)
+                Me.Icon = BitmapFrame.Create(iconStream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.OnLoad)
                 iconStream.Dispose()
             End Using
-            ' The autostart lookup shares the Try with the icon loading. If the icon fails to
-            ' load, this lookup is skipped and IsAutoStart stays False.
+        Catch ex As Exception
+        End Try
+
+        ' The autostart lookup has its own Try, so a failed icon load does not skip it.
+        Try
             _isAutoStart = Tools.IsStartUp(APPNAME)
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("IsAutoStart"))
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("AutoStartIcon"))
