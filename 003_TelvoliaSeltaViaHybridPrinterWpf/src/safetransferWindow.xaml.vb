@@ -134,6 +134,7 @@ Public Class SafeTransferWindow
                 HandleDrop(paths.ToList, 1)
             End If
         End If
+        RemoveBorder(CType(sender, Controls.Label))
 
         ' The drop is marked handled so it goes no further than this label.
         e.Handled = True
@@ -146,6 +147,7 @@ Public Class SafeTransferWindow
                 HandleDrop(paths.ToList, 2)
             End If
         End If
+        RemoveBorder(CType(sender, Controls.Label))
 
         e.Handled = True
     End Sub
@@ -157,6 +159,7 @@ Public Class SafeTransferWindow
                 HandleDrop(paths.ToList, 3)
             End If
         End If
+        RemoveBorder(CType(sender, Controls.Label))
 
         e.Handled = True
     End Sub
@@ -175,13 +178,18 @@ Public Class SafeTransferWindow
             Dim paths As String() = e.Data.GetData(DataFormats.FileDrop)
             If paths IsNot Nothing AndAlso paths.Any Then
                 Dim totalsize As Long = 0
+                Dim allFiles As Boolean = True
                 For Each path In paths
+                    If Not System.IO.File.Exists(path) Then
+                        allFiles = False
+                        Exit For
+                    End If
                     Dim file = New System.IO.FileInfo(path)
                     totalsize += file.Length
                 Next
                 ' 52428800 is 50 × 1024 × 1024 bytes, or 50 MiB, counted over all dropped files
                 ' together.
-                If totalsize <= 52428800 Then
+                If allFiles AndAlso totalsize <= 52428800 Then
                     e.Effects = DragDropEffects.Link
                 End If
             End If
@@ -217,8 +225,8 @@ Public Class SafeTransferWindow
 
     Private Sub HandleDropThreaded(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
         ' Windows and dialogs must be created on the UI thread, so all the work is queued to the
-        ' dispatcher. BeginInvoke returns without waiting for it.
-        Application.Current.Dispatcher.BeginInvoke((Sub()
+        ' dispatcher. Invoke waits for it, so the worker completes after the send.
+        Application.Current.Dispatcher.Invoke((Sub()
                                                         Dim tempTopMost = Me.Topmost
                                                         ' Topmost is turned off so the modal input window
                                                         ' and the message boxes are not covered by this
