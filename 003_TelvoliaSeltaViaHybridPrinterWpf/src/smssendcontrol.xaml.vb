@@ -74,10 +74,11 @@ Partial Public Class SmsInputControl
             destination0 = destination0.Replace(" ", "")
             If String.IsNullOrWhiteSpace(destination0) Then Return destination0
 
+            _readingRecipient = True
             For Each destinationCountriesSearch As String In Countries
                 If destination0.StartsWith(destinationCountriesSearch) Then
                     'found the normal 2 digits country code 
-                    destination0 = destination0.Replace(destinationCountriesSearch, "")
+                    destination0 = destination0.Substring(destinationCountriesSearch.Length)
 
                     'set the combobox values of country and code
                     SmsCountry.SelectedValue = destinationCountriesSearch
@@ -86,11 +87,11 @@ Partial Public Class SmsInputControl
 
                     Exit For
                 End If
-                ' Tries the "+" form of the country: every "0" is removed, so "0049" is
+                ' Tries the "+" form of the country: the leading zeros are removed, so "0049" is
                 ' matched as "+49".
-                If destination0.StartsWith("+" & destinationCountriesSearch.Replace("0", "")) Then
+                If destination0.StartsWith("+" & destinationCountriesSearch.TrimStart("0"c)) Then
                     'found the 3 digits country code replacing with zero
-                    destination0 = destination0.Replace("+" & destinationCountriesSearch.Replace("0", ""), "")
+                    destination0 = destination0.Substring(("+" & destinationCountriesSearch.TrimStart("0"c)).Length)
 
                     'set the combobox values of country and code
                     SmsCountry.SelectedValue = destinationCountriesSearch
@@ -100,15 +101,19 @@ Partial Public Class SmsInputControl
                     Exit For
                 End If
             Next
+            _readingRecipient = False
 
             For Each destinationCodesSearch As String In Codes
                 If destination0.StartsWith(destinationCodesSearch) Then
                     'found the full 4 digits phone code 
-                    destination0 = destination0.Replace(destinationCodesSearch, "")
+                    destination0 = destination0.Substring(destinationCodesSearch.Length)
+
+                    'set the combobox values of country and code
+                    SmsCode.SelectedValue = destinationCodesSearch
                     Exit For
                 ElseIf destinationCodesSearch.StartsWith("0") AndAlso destination0.StartsWith(destinationCodesSearch.Substring(1)) Then
                     'found the phone code missing the leading zero
-                    destination0 = destination0.Replace(destinationCodesSearch.Substring(1), "")
+                    destination0 = destination0.Substring(destinationCodesSearch.Length - 1)
 
                     'set the combobox values of country and code
                     SmsCode.SelectedValue = destinationCodesSearch
@@ -187,6 +192,7 @@ Partial Public Class SmsInputControl
         e.Handled = Not Tools.NumbersOnly(e.Text)
     End Sub
     Private _isPasting As Boolean = False
+    Private _readingRecipient As Boolean = False
     Private Sub TextBox_Pasting_1(sender As Object, e As DataObjectPastingEventArgs)
         If e.DataObject.GetDataPresent(GetType(String)) Then
             Dim text As String = CStr(e.DataObject.GetData(GetType(String)))
@@ -215,6 +221,8 @@ Partial Public Class SmsInputControl
                 _settings.SmsTransport.Recipient = sb
                 _isPasting = True
                 e.CancelCommand()
+                RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("Recipient"))
+                _isPasting = False
             Else
                 _settings.SmsTransport.Recipient = text
                 _isPasting = True
@@ -236,8 +244,9 @@ Partial Public Class SmsInputControl
     Private Sub SmsCountry_SelectionChanged(sender As Object, e As SelectionChangedEventArgs) Handles SmsCountry.SelectionChanged
         RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("Codes"))
         If SmsCode IsNot Nothing AndAlso SmsCode.SelectedValue Is Nothing AndAlso SmsCode.Items.Count > 0 Then SmsCode.SelectedIndex = 0
-        ' Stores the number again so the saved value carries the new country prefix.
-        If txtRecipient IsNot Nothing Then Recipient = txtRecipient.Text
+        ' Stores the number again so the saved value carries the new country prefix, unless the
+        ' Recipient getter made the change.
+        If txtRecipient IsNot Nothing AndAlso Not _readingRecipient Then Recipient = txtRecipient.Text
     End Sub
 
     Public Sub New()
