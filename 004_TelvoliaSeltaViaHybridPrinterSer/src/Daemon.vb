@@ -105,7 +105,11 @@ Public Class Daemon
             If _logger.IsDebugEnabled Then
                 _logger.Debug("Closing service host")
             End If
-            _host.Close()
+            If _host.State = CommunicationState.Faulted Then
+                _host.Abort()
+            Else
+                _host.Close()
+            End If
         End If
         ' Cleared so a later start builds a new host, because a closed ServiceHost cannot be
         ' opened again.
