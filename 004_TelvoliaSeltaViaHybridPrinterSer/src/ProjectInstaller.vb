@@ -72,23 +72,25 @@ Public Class ProjectInstaller
         Try
             _logger.Info("Checking for installed BMServer")
             ' The name must match ServiceInstaller1.ServiceName.
-            Dim sctl As ServiceController = New ServiceController("BMServer")
+            Using sctl As ServiceController = New ServiceController("BMServer")
 
-            If Not sctl Is Nothing Then
-                _logger.Info("BMServer is installed")
+                If Not sctl Is Nothing Then
+                    _logger.Info("BMServer is installed")
 
-                ' Reading Status throws InvalidOperationException when no such service exists,
-                ' which the catch below handles on a first install.
-                If (sctl.Status <> ServiceControllerStatus.Stopped) Then
-                    _logger.Info("Stopping BMServer...")
-                    sctl.Stop()
+                    ' Reading Status throws InvalidOperationException when no such service exists,
+                    ' which the catch below handles on a first install.
+                    If (sctl.Status <> ServiceControllerStatus.Stopped) Then
+                        _logger.Info("Stopping BMServer...")
+                        sctl.Stop()
+                        sctl.WaitForStatus(ServiceControllerStatus.Stopped)
+                    End If
+
+                    _logger.Info("Uninstalling BMServer before install")
+                    ' Runs the uninstall steps of the child installers, which delete the
+                    ' registered BMServer service.
+                    Uninstall(Nothing)
                 End If
-
-                _logger.Info("Uninstalling BMServer before install")
-                ' Runs the uninstall steps of the child installers, which delete the
-                ' registered BMServer service.
-                Uninstall(Nothing)
-            End If
+            End Using
         Catch ex As Exception
             ' Errors are logged and swallowed so the install goes on either way.
             _logger.Error("Exception", ex)
