@@ -4,7 +4,7 @@ Imports log4net
 
 Public Class FSettings
     ''' <summary>
-    ''' Set by every value handler; cleared after loading and when saving.
+    ''' Set by every value handler; cleared after loading and after a successful save.
     ''' </summary>
     Private _changed As Boolean = False
     ''' <summary>
@@ -118,7 +118,6 @@ Public Class FSettings
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        _changed = False
         Try
             Using Proxy As New Telvolia.SeltaVia.Hybrid.Printer.Server.Controller.PrintServer.BMServiceClient()
                 Proxy.Open()
@@ -145,9 +144,12 @@ Public Class FSettings
                 Proxy.ReloadSettings()
                 Proxy.Close()
             End Using
+            _changed = False
 
         Catch ex As Exception
             _logger.Fatal("Exception", ex)
+            MsgBox("Fehler beim Speichern der Servereinstellungen." & vbNewLine & "Bitte prüfen Sie ob der BriefManager-Server Dienst gestartet ist!", MsgBoxStyle.Critical, "BriefManager - Server")
+            Exit Sub
         End Try
 
         MsgBox("Die Einstellungen wurden übernommen und aktiviert.", MsgBoxStyle.Information, "TELVOLIA post - BriefManager Server - Spooler")
