@@ -23,7 +23,7 @@ Module Module1
             Dim createdNew As Boolean
             ' The mutex is named after the assembly, so only one controller per session gets
             ' createdNew = True. Keeping it in a module field holds the reference, so it stays
-            ' owned for the life of the process.
+            ' owned until the process exits or hands over to an elevated copy.
             mtx = New Threading.Mutex(True, My.Application.Info.AssemblyName, createdNew)
             If Not createdNew Then
                 _logger.Warn("Controller already running, exiting.")
@@ -149,6 +149,8 @@ Module Module1
         _contextMenuStrip.Items(1).Enabled = False
         _contextMenuStrip.Items(3).Enabled = False
         _contextMenuStrip.Items(4).Enabled = False
+        ' The handle is created here on the UI thread, so InvokeRequired can detect pool threads.
+        Dim menuHandle = _contextMenuStrip.Handle
     End Sub
 
     Private Sub Administrator()
@@ -160,6 +162,8 @@ Module Module1
             .Verb = "runas",
             .FileName = Application.ExecutablePath
         }
+        mtx.ReleaseMutex()
+        mtx.Close()
         Process.Start(processInfo)
         Application.Exit()
     End Sub
@@ -438,6 +442,10 @@ Module Module1
     End Sub
 
     Private Sub GetServiceStatus()
+        If _contextMenuStrip.InvokeRequired Then
+            _contextMenuStrip.Invoke(New MethodInvoker(AddressOf GetServiceStatus))
+            Return
+        End If
         If _serviceController IsNot Nothing Then
             ' ServiceController caches its status, so Refresh is needed on every tick to see
             ' changes.
@@ -508,6 +516,8 @@ Module Module1
     Private Sub ExitController()
         _timer.[Stop]()
         _timer.Dispose()
+        _notifyTimer.[Stop]()
+        _notifyTimer.Dispose()
         ' Hiding the icon before Dispose removes it from the tray at once. Application.Exit then
         ' ends the Application.Run loop in Main.
         _notifyIcon.Visible = False
