@@ -372,8 +372,8 @@ Public Class WcrService
         _logger.Debug("Cleaning xml tags")
         ' Whitespace inside every tag is removed so that tags broken up by PDF text extraction
         ' still match. For example "</Brief Manager>" becomes "</BriefManager>". Tags that contain
-        ' CDATA are skipped so the spaces in their content are kept.
-        For Each mtx As Match In Regex.Matches(text, "<(.*?)>")
+        ' CDATA sections are matched whole and skipped so the spaces in their content are kept.
+        For Each mtx As Match In Regex.Matches(text, "(?s:<!\[CDATA\[.*?\]\]>)|<(.*?)>")
             If Not mtx.Value.Contains("CDATA") Then
                 Dim value As String = Regex.Replace(mtx.Value, "(\s+)", "")
                 ' Replace changes every copy of this tag in the text. A later identical match then
@@ -484,6 +484,7 @@ Public Class WcrService
             ParseDuplicate(doc, res)
             ParseCopies(doc, res)
             ParseDelivery(doc, res)
+            ParseDeMailTag(doc, res)
 
             ' Copy addresses are read last. They are lowercased but not trimmed.
             Dim xCopyEmailAddresses As XElement = doc.Element("CopyEmailAddresses")

@@ -39,7 +39,7 @@ Public Class WcrTests
     Private Shared Function Block() As String
         Dim r As New Result With {.Filename = "brief.pdf", .Testmode = True, .Approve = True}
         r.CopyEmailAddresses.Add(" Copy@Example.org ")
-        r.Email.Active = True : r.Email.Subject = "Ihr Auftrag"
+        r.Email.Active = True : r.Email.Subject = "Ihr Auftrag" : r.Email.BodyHtml = "<p>Guten Tag</p><p class=""gruss"">Ihr Team</p>"
         r.Circular.Active = True : r.Circular.PageMark = "Seite 1" : r.Circular.PageCount = 3 : r.Circular.Attachments = True
         r.Copies.Active = True : r.Copies.Count = 2 : r.Copies.Text = "Kopie"
         r.PrintCopy.Active = True : r.PrintCopy.Printer = "Laser 2" : r.PrintCopy.Copies = 2
@@ -58,6 +58,7 @@ Public Class WcrTests
         Assert.True(r.Approve)
         Assert.Equal({"copy@example.org"}, r.CopyEmailAddresses)
         Assert.Equal("Ihr Auftrag", r.Email.Subject)
+        Assert.Equal("<p>Guten Tag</p><p class=""gruss"">Ihr Team</p>", r.Email.BodyHtml)
         Assert.Equal("Seite 1", r.Circular.PageMark)
         Assert.Equal(3, r.Circular.PageCount)
         Assert.True(r.Circular.Attachments)
@@ -66,6 +67,7 @@ Public Class WcrTests
         Assert.Equal("Laser 2", r.PrintCopy.Printer)
         Assert.Equal("/tmp/archiv", r.Filing.Path)
         Assert.Equal("Vertrieb", r.PostManager.Group)
+        Assert.Equal(1, r.DeMail.Mode)
         Assert.Equal(101, r.Sign.SignMethod)
         Assert.True(r.Delivery.Tracking)
         Assert.True(r.Delivery.ReplyEnvelope)
