@@ -171,7 +171,8 @@ Public Class TelvoliaService
     Public Function SendSafeTransfer(ByVal settings As Model.Settings, ByVal files As List(Of String)) As SendJobResult
         Dim result As New SendJobResult
         Try
-            Using biz As New HybridService.BriefManagerSoapClient()
+            Dim biz As New HybridService.BriefManagerSoapClient()
+            Try
                 Dim auth As HybridService.Credential = CreateProxyAuthentication(settings.Authentication)
                 Dim options As New HybridService.SafeTransferOptions
                 ' Sized as files.Count - 1, so an empty list yields a zero-length array.
@@ -215,7 +216,10 @@ Public Class TelvoliaService
                     result.Success = True
                 End If
                 biz.Close()
-            End Using
+            Catch
+                biz.Abort()
+                Throw
+            End Try
         Catch ex As EndpointNotFoundException
             _logger.Warn("No connection", ex)
             result.Error = True
@@ -587,7 +591,8 @@ Public Class TelvoliaService
                 filePrint.Attachments.Add(attachment)
             End If
             _logger.Debug("Sending request")
-            Using biz As HybridService.BriefManagerSoapClient = CreateProxy()
+            Dim biz As HybridService.BriefManagerSoapClient = CreateProxy()
+            Try
                 ' Circular jobs go to CreateCircularJob with Transport narrowed to Print plus only
                 ' the PostDeliver and 128 bits taken from channel. The full channel value is not
                 ' sent.
@@ -633,7 +638,11 @@ Public Class TelvoliaService
                         result.Contingent = response.Contingent
                     End If
                 End If
-            End Using
+                biz.Close()
+            Catch
+                biz.Abort()
+                Throw
+            End Try
             ' Local copy printing, archiving and source deletion only happen for jobs the service
             ' accepted.
             If result.Success Then
@@ -1362,14 +1371,18 @@ Public Class TelvoliaService
                 Dim doPayform As Integer = 0
                 If settings.Printing.PaymentForm Then doPayform = 2
 
-                Using biz As HybridService.BriefManagerSoapClient = CreateProxy()
+                Dim biz As HybridService.BriefManagerSoapClient = CreateProxy()
+                Try
                     ' Only the first page is uploaded. The total page count computed above is
                     ' passed separately.
                     Dim b As Byte() = PdfService.GetFirstPage(file)
                     result = biz.CalculatePriceShort(CreateProxyAuthentication(settings.Authentication), b, pageCount, settings.Printing.Color, settings.Printing.Duplex, settings.Printing.Enveloping, channel, settings.TempAttachments.Count, settings.Printing.TackAttachments, settings.SmsTransport.Recipient, settings.FaxTransport.Recipient, settings.SmsTransport.Message, doPayform)
                     biz.Close()
                     b = Nothing
-                End Using
+                Catch
+                    biz.Abort()
+                    Throw
+                End Try
                 If result Is Nothing Then Throw New ApplicationException("no valid response from service")
                 If result.Result.ErrorNumber <> 0 Then Throw New ApplicationException(String.Format("{0} ({1})", result.Result.ErrorMessage, result.Result.ErrorCode))
 
