@@ -10,7 +10,7 @@ Public Class AddressRecipient
     Implements INotifyPropertyChanged
 
     <NonSerialized> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
-    Public Event Changed()
+    <NonSerialized> Public Event Changed()
 
     Private _address As String = String.Empty
     <DataMember>

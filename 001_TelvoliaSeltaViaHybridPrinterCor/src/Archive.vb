@@ -13,7 +13,7 @@ Imports System.Runtime.Serialization
         Me._timeStamp = False
         Me._sign = False
     End Sub
-    Public Event Changed()
+    <NonSerialized()> Public Event Changed()
     <DataMember()> Public Property Path() As String
         Get
             Return Me._path

@@ -9,7 +9,7 @@ Imports System.Runtime.Serialization
 Public Class Attachment
   Implements INotifyPropertyChanged
 
-  Public Event Changed()
+  <NonSerialized> Public Event Changed()
   Private _type As Integer = 0
   Private _bytes As Byte() = Nothing
   Private _file As String = String.Empty

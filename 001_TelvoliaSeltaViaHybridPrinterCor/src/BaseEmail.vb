@@ -9,9 +9,9 @@ Imports System.Runtime.Serialization
 Public MustInherit Class BaseEmail
   Implements INotifyPropertyChanged
 
-  Public Event Changed()
+  <NonSerialized()> Public Event Changed()
   Private _active As Boolean = False
-  Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+  <NonSerialized()> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
 
   ''' <summary>
   ''' PropertyChanged fires on every set, but Changed fires only when the value actually differs.

@@ -9,7 +9,7 @@ Imports System.Runtime.Serialization
 Public Class CircularJobOptions
   Implements INotifyPropertyChanged
 
-  Public Event Changed()
+  <NonSerialized> Public Event Changed()
   Private _active As Boolean = False
   Private _pageCount As Integer = 0
   Private _pageMark As String = String.Empty

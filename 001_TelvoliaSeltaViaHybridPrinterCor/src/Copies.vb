@@ -10,8 +10,8 @@ Imports System.Runtime.Serialization
 
   ' This event is required to implement the INotifyPropertyChanged
   ' interface so that the UI is notified of any changes
-  Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
-  Public Event Changed(price As Boolean)
+  <NonSerialized()> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+  <NonSerialized()> Public Event Changed(price As Boolean)
   Private _active As Boolean = False
   Private _count As Integer = 0
   Private _text As String = ""

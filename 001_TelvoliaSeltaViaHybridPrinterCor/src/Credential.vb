@@ -8,7 +8,7 @@ Imports System.ComponentModel
 Public Class Credential
     Implements INotifyPropertyChanged
 
-    Public Event Changed()
+    <NonSerialized()> Public Event Changed()
 
     Private _username As String = String.Empty
     Private _password As String = String.Empty

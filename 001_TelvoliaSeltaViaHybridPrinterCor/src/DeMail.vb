@@ -9,8 +9,8 @@ Imports System.Runtime.Serialization
 Public Class DeMail
     Implements INotifyPropertyChanged
 
-    Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
-    Public Event Changed()
+    <NonSerialized()> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+    <NonSerialized()> Public Event Changed()
 
     Private _active As Boolean = False
     <DataMember>

@@ -5,8 +5,8 @@ Imports System.Runtime.Serialization
 Public Class Duplicate
     Implements INotifyPropertyChanged
 
-    Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
-    Public Event Changed()
+    <NonSerialized()> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
+    <NonSerialized()> Public Event Changed()
 
     Private _active As Boolean = False
     <DataMember>

@@ -7,7 +7,7 @@ Imports System.ComponentModel
 Public Class EmailTransport
     Implements INotifyPropertyChanged
 
-    Public Event Changed()
+    <NonSerialized()> Public Event Changed()
 
     Private _active As Boolean = False
     <DataMember()>

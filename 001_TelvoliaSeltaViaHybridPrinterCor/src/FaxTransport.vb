@@ -11,7 +11,7 @@ Public Class FaxTransport
     Implements INotifyPropertyChanged
 
     <NonSerialized> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
-    Public Event Changed()
+    <NonSerialized> Public Event Changed()
 
     Private _active As Boolean = False
     <DataMember>

@@ -10,7 +10,7 @@ Public Class FunctionVisiblity
     Implements INotifyPropertyChanged
 
     <NonSerialized> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
-    Public Event Changed()
+    <NonSerialized> Public Event Changed()
 
     Private _config As Boolean = True
     <DataMember>

@@ -20,7 +20,7 @@ Public Class Printing
     ''' The argument says whether the change may affect price. Every setter passes True except
     ''' DeliverAt, which passes False.
     ''' </summary>
-    Public Event Changed(ByVal price As Boolean)
+    <NonSerialized()> Public Event Changed(ByVal price As Boolean)
 #End Region
 
     ''' <summary>

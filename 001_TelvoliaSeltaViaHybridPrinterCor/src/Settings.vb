@@ -18,7 +18,7 @@ Public Class Settings
     Implements INotifyPropertyChanged
 
     <NonSerialized> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
-    Public Event Changed(price As Boolean)
+    <NonSerialized> Public Event Changed(price As Boolean)
 
     Public Sub New()
     End Sub

@@ -12,7 +12,7 @@ Public Class SignTransport
     Implements INotifyPropertyChanged
 
     <NonSerialized> Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
-    Public Event Changed()
+    <NonSerialized> Public Event Changed()
 
     Private _active As Boolean = False
     <DataMember>

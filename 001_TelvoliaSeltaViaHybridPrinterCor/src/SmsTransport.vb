@@ -10,7 +10,7 @@ Public Class SmsTransport
     ''' Raised only when a set changes a value, and before the field is updated, so handlers still
     ''' read the old value.
     ''' </summary>
-    Public Event Changed()
+    <NonSerialized> Public Event Changed()
 
     Private _active As Boolean = False
     <System.Runtime.Serialization.DataMember>

@@ -25,7 +25,7 @@ Public Class Smtp
     Private _tls As Boolean = False
     Private _active As Boolean = False
 
-    Public Event Changed()
+    <NonSerialized> Public Event Changed()
     ''' <summary>
     ''' On an event, NonSerialized marks the backing delegate, so PropertyChanged subscribers
     ''' are not written by binary serialization.
