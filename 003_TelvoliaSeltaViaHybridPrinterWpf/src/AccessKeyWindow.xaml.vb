@@ -37,7 +37,7 @@ Public Class AccessKeyWindow
                                                                System.Windows.Media.Imaging.
                                                                BitmapCreateOptions.
                                                                IgnoreColorProfile,
-                                                               System.Windows.Media.Imaging.BitmapCacheOption.Default)
+                                                               System.Windows.Media.Imaging.BitmapCacheOption.OnLoad)
         s.Dispose()
       End Using
     Catch ex As Exception

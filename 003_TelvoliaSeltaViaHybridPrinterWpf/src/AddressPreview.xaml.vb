@@ -40,7 +40,7 @@ Public Class AddressPreview
                                                                System.Windows.Media.Imaging.
                                                                BitmapCreateOptions.
                                                                IgnoreColorProfile,
-                                                               System.Windows.Media.Imaging.BitmapCacheOption.Default)
+                                                               System.Windows.Media.Imaging.BitmapCacheOption.OnLoad)
         s.Dispose()
       End Using
     Catch ex As Exception

@@ -163,7 +163,7 @@ Public Class AddressBookWindow : Inherits Window : Implements INotifyPropertyCha
                                                                System.Windows.Media.Imaging.
                                                                BitmapCreateOptions.
                                                                IgnoreColorProfile,
-                                                               System.Windows.Media.Imaging.BitmapCacheOption.Default)
+                                                               System.Windows.Media.Imaging.BitmapCacheOption.OnLoad)
         s.Dispose()
       End Using
     Catch ex As Exception

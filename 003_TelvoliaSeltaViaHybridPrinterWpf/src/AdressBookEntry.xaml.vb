@@ -80,7 +80,7 @@ Public Class AdressBookEntry
         Dim ex As Exception
         Try
             Using program_logo_cc_sizes = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Icon = Imaging.BitmapFrame.Create(program_logo_cc_sizes, Imaging.BitmapCreateOptions.IgnoreColorProfile, Imaging.BitmapCacheOption.Default)
+                Icon = Imaging.BitmapFrame.Create(program_logo_cc_sizes, Imaging.BitmapCreateOptions.IgnoreColorProfile, Imaging.BitmapCacheOption.OnLoad)
                 program_logo_cc_sizes.Dispose()
             End Using
         Catch ex

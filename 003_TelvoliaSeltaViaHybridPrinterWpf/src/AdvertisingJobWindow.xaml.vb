@@ -94,7 +94,7 @@ Partial Public Class AdvertisingJobForm
             ' If the icon resource cannot be loaded, the exception is swallowed and the window
             ' keeps its default icon.
             Using resourceStream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = BitmapFrame.Create(resourceStream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.[Default])
+                Me.Icon = BitmapFrame.Create(resourceStream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.OnLoad)
 
                 resourceStream.Dispose()
             End Using

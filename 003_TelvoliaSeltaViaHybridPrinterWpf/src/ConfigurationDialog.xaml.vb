@@ -266,7 +266,7 @@ Public Class ConfigurationDialog
         Try
             ' The icon is optional. If loading it fails, the window keeps its default icon.
             Using iconStream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = System.Windows.Media.Imaging.BitmapFrame.Create(iconStream, Windows.Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, Windows.Media.Imaging.BitmapCacheOption.Default)
+                Me.Icon = System.Windows.Media.Imaging.BitmapFrame.Create(iconStream, Windows.Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, Windows.Media.Imaging.BitmapCacheOption.OnLoad)
                 iconStream.Dispose()
             End Using
 

@@ -9,7 +9,7 @@ Public Class ImportAuthWindow
 			' Any failure loading the icon is swallowed, so the window simply keeps the default
 			' icon and still opens.
 			Using stream As Stream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-				Me.Icon = BitmapFrame.Create(stream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.Default)
+				Me.Icon = BitmapFrame.Create(stream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.OnLoad)
 				stream.Dispose()
 			End Using
 		Catch ex As Exception

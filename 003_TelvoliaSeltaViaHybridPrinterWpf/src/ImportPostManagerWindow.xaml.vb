@@ -15,7 +15,7 @@ Public Class ImportPostManagerWindow
 		Try
 			' Any failure loading the icon is swallowed, so the window keeps the default icon.
 			Using stream As Stream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-				Me.Icon = BitmapFrame.Create(stream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.Default)
+				Me.Icon = BitmapFrame.Create(stream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.OnLoad)
 				stream.Dispose()
 			End Using
 		Catch ex As Exception

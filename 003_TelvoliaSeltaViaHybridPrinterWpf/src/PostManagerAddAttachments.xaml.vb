@@ -154,7 +154,7 @@ Public Class PostManagerAddAttachments
 	Private Sub PostManagerAddAttachments_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
 		Try
 			Using stream As Stream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-				Me.Icon = BitmapFrame.Create(stream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.Default)
+				Me.Icon = BitmapFrame.Create(stream, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.OnLoad)
 				stream.Dispose()
 			End Using
 		Catch ex As Exception

@@ -121,7 +121,7 @@ Public Class PrintDialog
         Try
             ' If the icon cannot be loaded, the window keeps its default icon.
             Using iconStream As System.IO.Stream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = System.Windows.Media.Imaging.BitmapFrame.Create(iconStream, Windows.Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, Windows.Media.Imaging.BitmapCacheOption.Default)
+                Me.Icon = System.Windows.Media.Imaging.BitmapFrame.Create(iconStream, Windows.Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, Windows.Media.Imaging.BitmapCacheOption.OnLoad)
                 iconStream.Dispose()
             End Using
         Catch ex As Exception

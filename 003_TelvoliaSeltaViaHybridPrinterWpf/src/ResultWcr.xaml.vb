@@ -32,7 +32,7 @@ Public Class ResultWcr
     Private Sub ResultWcr_Loaded(sender As Object, e As RoutedEventArgs) Handles Me.Loaded
         Try
             Using strm As System.IO.Stream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = BitmapFrame.Create(strm, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.Default)
+                Me.Icon = BitmapFrame.Create(strm, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.OnLoad)
                 strm.Dispose()
             End Using
         Catch ex As Exception

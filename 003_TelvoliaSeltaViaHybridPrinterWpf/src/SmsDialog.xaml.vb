@@ -193,7 +193,7 @@ Partial Public Class SmsDialog
         ' If the icon cannot be loaded, the window keeps its default icon and loading continues.
         Try
             Using resourceStream As Stream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = System.Windows.Media.Imaging.BitmapFrame.Create(resourceStream, System.Windows.Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, System.Windows.Media.Imaging.BitmapCacheOption.Default)
+                Me.Icon = System.Windows.Media.Imaging.BitmapFrame.Create(resourceStream, System.Windows.Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, System.Windows.Media.Imaging.BitmapCacheOption.OnLoad)
                 resourceStream.Dispose()
             End Using
         Catch ex As Exception

@@ -159,7 +159,7 @@ Public Class SpoolerWindow
         Try
             ' If the icon cannot be loaded, the window keeps its default icon.
             Using ico = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = BitmapFrame.Create(ico, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.Default)
+                Me.Icon = BitmapFrame.Create(ico, BitmapCreateOptions.IgnoreColorProfile, BitmapCacheOption.OnLoad)
                 ico.Dispose()
             End Using
         Catch ex As Exception

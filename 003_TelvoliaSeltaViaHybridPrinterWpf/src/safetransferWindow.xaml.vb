@@ -71,7 +71,7 @@ Public Class SafeTransferWindow
             ' Any failure while loading the icon is ignored, and the window still opens with the
             ' default icon.
             Using stream As Stream = Application.GetResourceStream(New Uri("pack://application:,,,/Telvolia.Printer.Wpf;component/Images/program_logo_cc_sizes.ico")).Stream
-                Me.Icon = Media.Imaging.BitmapFrame.Create(stream, Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, Media.Imaging.BitmapCacheOption.[Default])
+                Me.Icon = Media.Imaging.BitmapFrame.Create(stream, Media.Imaging.BitmapCreateOptions.IgnoreColorProfile, Media.Imaging.BitmapCacheOption.OnLoad)
                 stream.Dispose()
             End Using
 
