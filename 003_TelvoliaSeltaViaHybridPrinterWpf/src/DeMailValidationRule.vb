@@ -18,7 +18,7 @@ Public Class DeMailValidationRule
     End Function
 
     Public Function IsEmail(email As String) As Boolean
-        Static rgx As New Regex("^[a-zA-Z][\w\.-]*[a-zA-Z0-9]@[a-zA-Z0-9][\w\.-]*\.de-mail\.de$")
+        Static rgx As New Regex("^[a-zA-Z0-9+]([\w\.+-]*[a-zA-Z0-9+])?@[a-zA-Z0-9][\w\.-]*\.de-mail\.de$")
         Return rgx.IsMatch(email)
     End Function
 End Class
