@@ -1,7 +1,7 @@
-' Stand-in for the hybrid-mail provider's SOAP contracts: the operations of BriefManagerSoap and httpSignSoap that 002 calls, with 002's namespaces, actions and message contracts.
+' Stand-in for the hybrid-mail provider's SOAP contracts: the operations of BriefManagerSoap and httpSignSoap that Printer.Core.Services calls, with its proxies' namespaces, actions and message contracts.
 
 ''' <summary>
-''' The contract namespaces of 002's proxies (HybridService.BriefManagerSoap, HttpSignService.httpSignSoap).
+''' The contract namespaces of Printer.Core.Services' proxies (HybridService.BriefManagerSoap, HttpSignService.httpSignSoap).
 ''' </summary>
 Public Module Names
     Public Const Hybrid As String = "https://api.lettergate.example/hybrid/1.0.1/"

@@ -1,4 +1,4 @@
-' Stand-in for Syncfusion's WPF controls (Syncfusion.PdfViewer.WPF, Syncfusion.Tools.WPF): PdfViewerControl and RibbonCommands with the members 003 uses; the viewer shows nothing.
+' Stand-in for Syncfusion's WPF controls (Syncfusion.PdfViewer.WPF, Syncfusion.Tools.WPF): PdfViewerControl and RibbonCommands with the members Printer.Wpf uses; the viewer shows nothing.
 Namespace Syncfusion.Windows.PdfViewer
 
     Public Class ErrorOccurredEventArgs

@@ -1,4 +1,4 @@
-' Stand-in for Xceed's WPF toolkit (Xceed.Wpf.Toolkit): only the controls and members 003 uses; they construct and hold values, nothing more.
+' Stand-in for Xceed's WPF toolkit (Xceed.Wpf.Toolkit): only the controls and members Printer.Wpf uses; they construct and hold values, nothing more.
 Namespace Xceed.Wpf.Toolkit
 
     Public Class BusyIndicator

@@ -8,7 +8,7 @@ Imports Telvolia.SeltaVia.Hybrid.Printer.Server.Controller
 Imports Xunit
 
 ''' <summary>
-''' The tray controller (006) against BMService hosted as ServerTests host it; the controller reaches it through its own
+''' The tray controller (Printer.Server.Controller) against BMService hosted as ServerTests host it; the controller reaches it through its own
 ''' proxy (the config's PrintServer.IBMService endpoint). Module1 is Friend and its handlers private: called by name.
 ''' </summary>
 <Collection("Server")>

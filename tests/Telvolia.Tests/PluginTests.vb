@@ -7,7 +7,7 @@ Imports Wcr = Telvolia.SeltaVia.Hybrid.Common.Wcr
 Imports Xunit
 
 ''' <summary>
-''' The helper's (008 Main.Run) silent path for one PDF argument, step by step as Run takes it, against the print
+''' The helper's (Printer.Plugin's Main.Run) silent path for one PDF argument, step by step as Run takes it, against the print
 ''' server as ServerTests hosts it (paused, so the job stays as it arrived).
 ''' </summary>
 <Collection("Server")>
