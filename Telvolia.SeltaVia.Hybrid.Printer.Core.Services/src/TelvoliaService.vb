@@ -463,12 +463,12 @@ Public Class TelvoliaService
                         .BodyText = settings.EmailRecipient.BodyText
                         ' When bit 16 of SignTransport.Transport is set, a signature job also
                         ' carries the fax recipient and the Fax flag.
-                        If (settings.SignTransport.Transport And 16) <> 0 Then
+                        If (settings.SignTransport.Transport And SignedTransportModeEnum.FToAny) <> 0 Then
                             options.Fax.Recipient = settings.FaxTransport.Recipient
                             If Not channel.HasFlag(PrintModeEnum.Fax) Then channel = channel Or PrintModeEnum.Fax
                         End If
                         If Not settings.SignTransport.Transport And Definitions.PrintModeEnum.EMail Then
-                            channel = channel - 16
+                            channel = channel - PrintModeEnum.EBRIEF
                         End If
                     End With
                 End If
@@ -804,7 +804,7 @@ Public Class TelvoliaService
             Throw
         Catch ex As Exception
             _logger.Fatal("Exception", ex)
-            Throw New TelvoliaException(999, ex)
+            Throw New TelvoliaException(ErrorEnum.GenericError, ex)
         End Try
     End Function
 
@@ -871,7 +871,7 @@ Public Class TelvoliaService
             Throw
         Catch ex As Exception
             _logger.Error("Exception", ex)
-            Throw New TelvoliaException(999, ex)
+            Throw New TelvoliaException(ErrorEnum.GenericError, ex)
         End Try
     End Function
 
@@ -881,8 +881,8 @@ Public Class TelvoliaService
             If settings.Testmode Then Return New PriceResult
             Dim result As HybridService.CalculatePriceInput_Response
             ' The type argument is 512 for SmsTransport.Type 1 and 256 for every other type.
-            Dim smsType As Integer = 256
-            If settings.SmsTransport.Type = 1 Then smsType = 512
+            Dim smsType As Integer = PrintModeEnum.SmsPremium
+            If settings.SmsTransport.Type = 1 Then smsType = PrintModeEnum.SmsStandard
             Dim price As New PriceResult
             If Not String.IsNullOrWhiteSpace(settings.SmsTransport.Recipient) Then
                 Using biz As HybridService.BriefManagerSoapClient = CreateProxy()
@@ -913,7 +913,7 @@ Public Class TelvoliaService
             Throw
         Catch ex As Exception
             _logger.Error("Exception", ex)
-            Throw New TelvoliaException(999, ex)
+            Throw New TelvoliaException(ErrorEnum.GenericError, ex)
         End Try
     End Function
 
@@ -968,7 +968,7 @@ Public Class TelvoliaService
             Throw
         Catch ex As Exception
             _logger.Error("Exception", ex)
-            Throw New TelvoliaException(999, ex)
+            Throw New TelvoliaException(ErrorEnum.GenericError, ex)
         End Try
     End Function
 
@@ -1165,7 +1165,7 @@ Public Class TelvoliaService
             Throw
         Catch ex As Exception
             _logger.Error("Exception", ex)
-            Throw New TelvoliaException(999, ex)
+            Throw New TelvoliaException(ErrorEnum.GenericError, ex)
         End Try
     End Function
 
@@ -1359,7 +1359,7 @@ Public Class TelvoliaService
                 End If
                 ' Exact equality: only a channel that is solely ElectronigSignature gets the fax
                 ' flag and fax recipient here.
-                If channel = PrintModeEnum.ElectronigSignature AndAlso (settings.SignTransport.Transport And 16) <> 0 Then
+                If channel = PrintModeEnum.ElectronigSignature AndAlso (settings.SignTransport.Transport And SignedTransportModeEnum.FToAny) <> 0 Then
                     channel = channel Or PrintModeEnum.Fax
                     'make a hybrid faxnumber to calculate an international
                     'tariff if no fax number is provided
@@ -1401,7 +1401,7 @@ Public Class TelvoliaService
             Throw
         Catch ex As Exception
             _logger.Error("Exception", ex)
-            Throw New TelvoliaException(999, ex)
+            Throw New TelvoliaException(ErrorEnum.GenericError, ex)
         Finally
             ' Runs on success and on every exception path, so a temporary fax recipient set above
             ' never outlives the call. The field becomes String.Empty, not its earlier blank
