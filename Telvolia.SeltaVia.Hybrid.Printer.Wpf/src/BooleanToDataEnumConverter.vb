@@ -40,18 +40,18 @@ Public NotInheritable Class BooleanToDataEnumConverter : Implements IValueConver
 				If CBool(value) Then
 					' Two-valued toggle: unchecking one option returns the other value, and an
 					' unknown parameter writes 0.
-					Return CType(1, DataEnum)
+					Return DataEnum.Placeholder
 				Else
-					Return CType(0, DataEnum)
+					Return DataEnum.Input
 				End If
 			Case "0"
 				If CBool(value) Then
-					Return CType(0, DataEnum)
+					Return DataEnum.Input
 				Else
-					Return CType(1, DataEnum)
+					Return DataEnum.Placeholder
 				End If
 			Case Else
-				Return CType(0, DataEnum)
+				Return DataEnum.Input
 		End Select
 	End Function
 End Class

@@ -14,13 +14,13 @@ Public NotInheritable Class DeMailModeToBooleanConverter : Implements IValueConv
 		' unchanged instead of forcing the other value.
 		_value = CInt(value)
 		Select Case parameter
-			Case 1
+			Case DeMail_Mode_ON
 				If value = DeMail_Mode_ON Then
 					Return True
 				Else
 					Return False
 				End If
-			Case 0
+			Case DeMail_Mode_OFF
 				If value = DeMail_Mode_OFF Then
 					Return True
 				Else

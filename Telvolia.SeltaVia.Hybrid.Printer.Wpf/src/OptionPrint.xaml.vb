@@ -210,7 +210,7 @@ Public Class OptionPrint
         Dim loop1 As Integer
         For loop1 = 1 To 56
             Dim tmpDate As DateTime = startDate.AddDays(loop1)
-            If tmpDate.DayOfWeek = DayOfWeek.Saturday OrElse CInt(tmpDate.DayOfWeek) = 0 Then
+            If tmpDate.DayOfWeek = DayOfWeek.Saturday OrElse tmpDate.DayOfWeek = DayOfWeek.Sunday Then
                 dtTimeToDeliver.BlackoutDates.Add(New CalendarDateRange(tmpDate))
             End If
         Next

@@ -85,8 +85,8 @@ Partial Public Class PresetConfigurationControl
         Dim deliverMethodList As List(Of ListItemInteger) = New List(Of ListItemInteger)
         ' Delivery method values are 0 for no registered mail and 1 for registered mail
         ' (drop-in).
-        deliverMethodList.Add(New ListItemInteger With {.Title = "kein Einschreiben", .Value = 0})
-        deliverMethodList.Add(New ListItemInteger With {.Title = "Einschreiben (Einwurf)", .Value = 1})
+        deliverMethodList.Add(New ListItemInteger With {.Title = "kein Einschreiben", .Value = Core.Definitions.RegisteredLetter.None})
+        deliverMethodList.Add(New ListItemInteger With {.Title = "Einschreiben (Einwurf)", .Value = Core.Definitions.RegisteredLetter.Throw})
         DeliverMethods = New ListCollectionView(deliverMethodList)
         ' The same settings instance is handed to every child control below.
         Me.Settings = settings

@@ -422,13 +422,13 @@ Public Class PrintDialog
                 Dim text = String.Format("Die Kosten für diesen Auftrag im Testmodus betragen:" & vbNewLine & "{0:#,##0.00} € (Netto: {1:#,##0.00} €).", e.Result.PriceVAT, e.Result.Price)
                 ' When bit 1 of the channel is set, the message adds that postage is included
                 ' in the price.
-                If (PrintDialogControl1.Channel() And 1) = 1 Then
+                If (PrintDialogControl1.Channel() And PrintModeEnum.Print) = PrintModeEnum.Print Then
                     text = text & vbNewLine & "Preis inkl. Porto."
                 End If
                 MsgBox(text, vbInformation, "BriefManager - Kosten berechnen")
             Else
                 Dim text = String.Format("Die Kosten für diesen Auftrag betragen:" & vbNewLine & "{0:#,##0.00} € (Netto: {1:#,##0.00} €).", e.Result.PriceVAT, e.Result.Price)
-                If (PrintDialogControl1.Channel() And 1) = 1 Then
+                If (PrintDialogControl1.Channel() And PrintModeEnum.Print) = PrintModeEnum.Print Then
                     text = text & vbNewLine & "Preis inkl. Porto."
                 End If
                 MsgBox(text, vbInformation, "BriefManager - Kosten berechnen")
