@@ -551,13 +551,13 @@ Public Class WcrService
         Dim xCircular As XElement = xel.Element("Circular")
         If (xCircular IsNot Nothing) Then
 
-            Dim xAcive As XElement = xCircular.Element("Active")
+            Dim xActive As XElement = xCircular.Element("Active")
             ' Unlike the other parsers, an unparsable value here resets the field to False or 0
             ' instead of leaving it unchanged. A missing or blank element still leaves it
             ' unchanged.
-            If xAcive IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(xAcive.Value) Then
+            If xActive IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(xActive.Value) Then
                 Dim val As Boolean
-                If Boolean.TryParse(xAcive.Value, val) Then
+                If Boolean.TryParse(xActive.Value, val) Then
                     res.Circular.Active = val
                 Else
                     res.Circular.Active = False

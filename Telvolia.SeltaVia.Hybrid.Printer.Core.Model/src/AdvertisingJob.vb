@@ -106,16 +106,16 @@ Public Class AdvertisingJob
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("EnvelopingText"))
         End Set
     End Property
-    Private _heavePaper As Boolean = False
+    Private _heavyPaper As Boolean = False
     ''' <summary>
     ''' Papier schwerer
     ''' </summary>
     Public Property HeavyPaper As Boolean
         Get
-            Return _heavePaper
+            Return _heavyPaper
         End Get
         Set(value As Boolean)
-            _heavePaper = value
+            _heavyPaper = value
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("HeavyPaper"))
         End Set
     End Property

@@ -65,16 +65,16 @@ Public Class AdvertisingJobPrice
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("ChargePortoNational"))
         End Set
     End Property
-    Private _dhargePortoInternational As Double = 0
+    Private _chargePortoInternational As Double = 0
     ''' <summary>
     ''' Porto
     ''' </summary>
     Public Property ChargePortoInternational As Double
         Get
-            Return _dhargePortoInternational
+            Return _chargePortoInternational
         End Get
         Set(value As Double)
-            _dhargePortoInternational = value
+            _chargePortoInternational = value
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("ChargePortoInternational"))
         End Set
     End Property

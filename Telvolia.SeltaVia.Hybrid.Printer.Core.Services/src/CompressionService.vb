@@ -51,11 +51,11 @@ Public Class CompressionService
                         ' The check runs only when the entry carries a CRC. A mismatch throws
                         ' ApplicationException.
                         If zipEntry.HasCrc Then
-                            Dim crc32__1 As New [Crc32]()
-                            crc32__1.Reset()
-                            crc32__1.Update(bytesDecompressed)
+                            Dim crc As New [Crc32]()
+                            crc.Reset()
+                            crc.Update(bytesDecompressed)
 
-                            If zipEntry.Crc <> crc32__1.Value Then
+                            If zipEntry.Crc <> crc.Value Then
                                 Throw New ApplicationException("file decompression crc failed")
                             End If
                         End If

@@ -154,10 +154,10 @@ Public Class TelvoliaService
             Dim msg As String = String.Format("Datum: {0} Uhr" & vbNewLine & "Auftrags-ID: {1}" & vbNewLine & "Kosten: {2:#,##0.00} € (Netto: {3:#,##0.00} €)" & vbNewLine & "Anschreiben: {4}" & vbNewLine & "CSV-Datei: {5}", DateTime.Now.ToString("dd.MM.yyyy HH:mm"), result.JobId, result.Calculation.PriceVAT, result.Calculation.Price, fileJob.Name, fileCsv.Name)
             ' The balloon appears only for an accepted job. msg shows the gross and net price from
             ' the service calculation.
-            Dim bingo As New System.Windows.Forms.NotifyIcon With {.Icon = My.Resources.program_logo_cc_sizes, .Visible = True}
-            AddHandler bingo.BalloonTipClosed, Sub() bingo.Dispose()
-            AddHandler bingo.BalloonTipClicked, Sub() bingo.Dispose()
-            bingo.ShowBalloonTip(1000, "BriefManager - Auftrag angenommen", msg, System.Windows.Forms.ToolTipIcon.Info)
+            Dim balloonIcon As New System.Windows.Forms.NotifyIcon With {.Icon = My.Resources.program_logo_cc_sizes, .Visible = True}
+            AddHandler balloonIcon.BalloonTipClosed, Sub() balloonIcon.Dispose()
+            AddHandler balloonIcon.BalloonTipClicked, Sub() balloonIcon.Dispose()
+            balloonIcon.ShowBalloonTip(1000, "BriefManager - Auftrag angenommen", msg, System.Windows.Forms.ToolTipIcon.Info)
 
         Catch ex As Exception
             Throw

@@ -65,7 +65,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
             }
         }
 
-        private static LoadingWindow _w;
+        private static LoadingWindow _loadingWindow;
 
         [STAThread]
         public static void Run(string[] args)
@@ -90,8 +90,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
             // Every log entry from this run carries the same new GUID, so one run can be told
             // apart from others in a shared log.
             log4net.LogicalThreadContext.Properties["Thread"] = uuid;
-            _w = new LoadingWindow();
-            _w.Show();
+            _loadingWindow = new LoadingWindow();
+            _loadingWindow.Show();
             _logger.Debug("Start");
 
             Settings s = null;
@@ -127,7 +127,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
 
             // Only /CONFIG is matched without regard to case and as a substring of any argument.
             // Every other switch must equal a whole argument exactly, case included.
-            if (args.Length > 0 && args.Where((bla) => bla.ToUpper().Contains("/CONFIG")).Any())
+            if (args.Length > 0 && args.Where((arg) => arg.ToUpper().Contains("/CONFIG")).Any())
             {
                 try
                 {
@@ -558,12 +558,12 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 Dispatcher d = Application.Current.Dispatcher;
                 d.BeginInvoke(new System.Action(() =>
                 {
-                    _w.Close();
+                    _loadingWindow.Close();
                 }), null);
             }
             else
             {
-                _w.Close();
+                _loadingWindow.Close();
             }
         }
 

@@ -126,7 +126,7 @@ Public Class AttachmentsView
             For Each attachment In selectPMAnlagen.GridAttachments.SelectedItems
                 ' A PostManager document that was already picked adds one copy instead of a new
                 ' row. The match is on PostManagerId.
-                Dim anlage = Me.Settings.TempAttachments.Where(Function(bla) bla.PostManagerId = attachment.Id).FirstOrDefault
+                Dim anlage = Me.Settings.TempAttachments.Where(Function(a) a.PostManagerId = attachment.Id).FirstOrDefault
                 If Not anlage Is Nothing Then
                     ' A copy change raises both events. A new row raises only the collection
                     ' event.
@@ -217,7 +217,7 @@ Public Class AttachmentsView
 
         ' A path already in the list adds one copy instead of a second row. The match is on the
         ' exact path string.
-        Dim anlage = Me.Settings.TempAttachments.Where(Function(bla) bla.File = file).FirstOrDefault
+        Dim anlage = Me.Settings.TempAttachments.Where(Function(a) a.File = file).FirstOrDefault
         If Not anlage Is Nothing Then
             anlage.Copies += 1
             RaiseEvent AttachmentsCollectionChanged()

@@ -128,10 +128,10 @@ Partial Public Class EmailPrintPanel
         ' The entry is read before Close, and it is used only when the dialog returned True and an
         ' entry was chosen.
         Dim dialog As Boolean? = adrbook.ShowDialog
-        Dim daye As Core.Model.AddressbookEntry = adrbook.AdressBookEntry
+        Dim entry As Core.Model.AddressbookEntry = adrbook.AdressBookEntry
         adrbook.Close()
-        If dialog.GetValueOrDefault AndAlso daye IsNot Nothing Then
-            Me.Settings.EmailRecipient.Recipient = daye.Email
+        If dialog.GetValueOrDefault AndAlso entry IsNot Nothing Then
+            Me.Settings.EmailRecipient.Recipient = entry.Email
             ' The recipient is set through Settings, so it is validated again here.
             Me.CheckRecipient()
         End If

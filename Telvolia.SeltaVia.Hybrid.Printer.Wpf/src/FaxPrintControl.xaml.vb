@@ -49,17 +49,17 @@ Partial Public Class FaxPrintPanel
     ''' </summary>
     Public Property Recipient As String
         Get
-            Dim tmpVar As String = Settings.FaxTransport.Recipient
-            If String.IsNullOrWhiteSpace(tmpVar) Then
+            Dim number As String = Settings.FaxTransport.Recipient
+            If String.IsNullOrWhiteSpace(number) Then
                 Return String.Empty
             Else
-                If tmpVar.StartsWith("+") Then
-                    tmpVar = tmpVar.Replace("+", "")
-                    tmpVar = "00" & tmpVar
+                If number.StartsWith("+") Then
+                    number = number.Replace("+", "")
+                    number = "00" & number
                 End If
                 For Each item In Countries
-                    If tmpVar.StartsWith(item) Then
-                        tmpVar = tmpVar.Substring(item.Length)
+                    If number.StartsWith(item) Then
+                        number = number.Substring(item.Length)
                         _readingRecipient = True
                         Try
                             Me.FaxCountry.SelectedValue = item
@@ -69,7 +69,7 @@ Partial Public Class FaxPrintPanel
                         Exit For
                     End If
                 Next
-                Return tmpVar
+                Return number
             End If
         End Get
         Set(value As String)
@@ -193,24 +193,24 @@ Partial Public Class FaxPrintPanel
     Private Sub CommandAdressBook_Executed(sender As Object, e As System.Windows.Input.ExecutedRoutedEventArgs)
         Dim adrbook As New AddressBookWindow With {.Owner = Window.GetWindow(Me)}
         Dim dialog As Boolean? = adrbook.ShowDialog
-        Dim daye As Core.Model.AddressbookEntry = adrbook.AdressBookEntry
+        Dim entry As Core.Model.AddressbookEntry = adrbook.AdressBookEntry
         adrbook.Close()
-        If dialog.GetValueOrDefault AndAlso daye IsNot Nothing Then
-            If Not String.IsNullOrWhiteSpace(daye.FaxCountry) Then
+        If dialog.GetValueOrDefault AndAlso entry IsNot Nothing Then
+            If Not String.IsNullOrWhiteSpace(entry.FaxCountry) Then
                 ' Pads with zeros until the value starts with "00", then removes "+". For example,
                 ' "+49" becomes "0+49", then "00+49", then "0049". Blank values take the other
                 ' branch, so the loop always ends.
-                Do Until daye.FaxCountry.StartsWith("00")
-                    daye.FaxCountry = "0" & daye.FaxCountry
+                Do Until entry.FaxCountry.StartsWith("00")
+                    entry.FaxCountry = "0" & entry.FaxCountry
                 Loop
-                daye.FaxCountry = daye.FaxCountry.Replace("+", "")
-                FaxCountry.SelectedValue = daye.FaxCountry
+                entry.FaxCountry = entry.FaxCountry.Replace("+", "")
+                FaxCountry.SelectedValue = entry.FaxCountry
             Else
                 Me.FaxCountry.SelectedValue = Nothing
             End If
             ' The country is selected first, so the setter puts that country's prefix in front of
             ' the number.
-            Recipient = daye.FaxCode & daye.Fax
+            Recipient = entry.FaxCode & entry.Fax
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("Recipient"))
         End If
 

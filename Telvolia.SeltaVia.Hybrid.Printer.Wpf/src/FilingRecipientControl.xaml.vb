@@ -57,7 +57,7 @@ Public Class FilingRecipientUserControl
         If Dialog.ShowDialog() Then
 
 
-            Dim inList = Settings.EmailTransport.EmailAddresses.Where(Function(bla) bla.Email.ToLower() = Dialog.Result.ToLower()).FirstOrDefault()
+            Dim inList = Settings.EmailTransport.EmailAddresses.Where(Function(a) a.Email.ToLower() = Dialog.Result.ToLower()).FirstOrDefault()
 
             If inList IsNot Nothing Then
                 MsgBox($"Die eingegebene E-Mail-Adresse ""{Dialog.Result}"" ist bereits in der Auflistung vorhanden.", MsgBoxStyle.Critical, "Verteiler E-Mail-Kopien")

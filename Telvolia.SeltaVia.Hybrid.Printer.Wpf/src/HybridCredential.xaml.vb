@@ -152,8 +152,8 @@ Public Class HybridCredentialControl
 
             ' e.Result is read only when there is no error, since reading it after a failure
             ' throws. "c" uses the current culture, e.g. 12.5 under de-DE gives "12,50 €".
-            Dim x As String = Microsoft.VisualBasic.Format(DirectCast(e.Result, HybridContingent).Contingent, "c")
-            MsgBox("Ihr Guthaben beträgt aktuell " + x, MsgBoxStyle.Information, "BriefManager - Guthaben")
+            Dim balance As String = Microsoft.VisualBasic.Format(DirectCast(e.Result, HybridContingent).Contingent, "c")
+            MsgBox("Ihr Guthaben beträgt aktuell " + balance, MsgBoxStyle.Information, "BriefManager - Guthaben")
 
         End If
         DisableBusy()

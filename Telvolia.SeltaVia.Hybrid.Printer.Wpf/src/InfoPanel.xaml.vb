@@ -141,9 +141,9 @@ Public Class InfoPanel
                         output.Watcher.Add(w)
                     Next
 
-                    Dim json = EncryptionService.Encrypt(XmlService.XMLSerialize(output), "<export-passphrase>")
+                    Dim encryptedXml = EncryptionService.Encrypt(XmlService.XMLSerialize(output), "<export-passphrase>")
 
-                    IO.File.WriteAllText(sfd.FileName, json)
+                    IO.File.WriteAllText(sfd.FileName, encryptedXml)
 
                     MsgBox("Die Einstellungen wurden erfolgreich exportiert.", vbInformation, "BriefManager - Export")
                 End If
@@ -182,8 +182,8 @@ Public Class InfoPanel
                         End If
                     End If
 
-                    Dim json = IO.File.ReadAllText(ofd.FileName)
-                    input = XmlService.XMLDeSerialize(Of BriefManagerSettings)(EncryptionService.Decrypt(json, "<export-passphrase>"))
+                    Dim encryptedXml = IO.File.ReadAllText(ofd.FileName)
+                    input = XmlService.XMLDeSerialize(Of BriefManagerSettings)(EncryptionService.Decrypt(encryptedXml, "<export-passphrase>"))
 
                     If inputCheckAuth Then
                         input.Settings.Authentication.Username = inputSettings.Authentication.Username

@@ -35,12 +35,12 @@ Public Class PrintDialog
     Private _file As String = String.Empty
     Private _original_file As String = String.Empty
     Private _CancelButtonVisibility As Windows.Visibility = Visibility.Collapsed
-    Private _bw_merger As BackgroundWorker = Nothing
+    Private _optimizeWorker As BackgroundWorker = Nothing
     ''' <summary>
     ''' Set by the overlay's cancel button on the UI thread and read by HandleMergeProgress and
     ''' the optimise worker, which stop on the next check.
     ''' </summary>
-    Private _cancel_merger As Boolean = False
+    Private _cancelOptimize As Boolean = False
 
     ' VisibilityProperty
     Public Property CancelButtonVisibility As Windows.Visibility
@@ -239,48 +239,48 @@ Public Class PrintDialog
         If PrintDialogControl1.Channel() = PrintModeEnum.TRUNK_CHANNEL Then
             If Me._settings.FaxTransport.Active AndAlso String.IsNullOrWhiteSpace(Me._settings.FaxTransport.Recipient) Then
                 SetBusy("Fax-Nummer wird abgefragt.")
-                Dim Param = New AddressBookWindow()
-                Param.Owner = Me
-                Dim result = Param.ShowDialog()
+                Dim addressBook = New AddressBookWindow()
+                addressBook.Owner = Me
+                Dim result = addressBook.ShowDialog()
                 ' Any result other than True aborts, including closing the address book. Every
                 ' abort path clears the busy state and closes the window before returning.
                 If Not result = True Then
                     MsgBox("Keine Fax-Nummer angegeben!", MsgBoxStyle.Critical, "BriefManager - Vorab per Fax")
                     DisableBusy()
-                    Param.Close()
+                    addressBook.Close()
                     Return
-                ElseIf String.IsNullOrWhiteSpace(Param.AdressBookEntry.FaxCountry) OrElse String.IsNullOrWhiteSpace(Param.AdressBookEntry.FaxCode) OrElse String.IsNullOrWhiteSpace(Param.AdressBookEntry.Fax) Then
+                ElseIf String.IsNullOrWhiteSpace(addressBook.AdressBookEntry.FaxCountry) OrElse String.IsNullOrWhiteSpace(addressBook.AdressBookEntry.FaxCode) OrElse String.IsNullOrWhiteSpace(addressBook.AdressBookEntry.Fax) Then
                     MsgBox("Keine gültige Fax-Nummer angegeben!", MsgBoxStyle.Critical, "BriefManager - Vorab per Fax")
                     DisableBusy()
-                    Param.Close()
+                    addressBook.Close()
                     Return
                 End If
 
                 ' The parts are joined in the order country, code, number before
                 ' normalisation. The result is written into the settings, so the online-letter
                 ' fax prompt below is skipped.
-                Me._settings.FaxTransport.Recipient = Tools.FixFaxNumber(Param.AdressBookEntry.FaxCountry & Param.AdressBookEntry.FaxCode & Param.AdressBookEntry.Fax)
-                Param.Close()
+                Me._settings.FaxTransport.Recipient = Tools.FixFaxNumber(addressBook.AdressBookEntry.FaxCountry & addressBook.AdressBookEntry.FaxCode & addressBook.AdressBookEntry.Fax)
+                addressBook.Close()
             End If
 
             If Me._settings.EmailRecipient.Active AndAlso String.IsNullOrWhiteSpace(Me._settings.EmailRecipient.Recipient) Then
                 SetBusy("E-Mail-Adresse wird abgefragt.")
-                Dim Param = New AddressBookWindow()
-                Param.Owner = Me
-                Dim result = Param.ShowDialog()
+                Dim addressBook = New AddressBookWindow()
+                addressBook.Owner = Me
+                Dim result = addressBook.ShowDialog()
                 If Not result = True Then
                     MsgBox("Keine E-Mail-Adresse angegeben!", MsgBoxStyle.Critical, "BriefManager - Vorab per E-Mail")
                     DisableBusy()
-                    Param.Close()
+                    addressBook.Close()
                     Return
-                ElseIf String.IsNullOrWhiteSpace(Param.AdressBookEntry.Email) Then
+                ElseIf String.IsNullOrWhiteSpace(addressBook.AdressBookEntry.Email) Then
                     MsgBox("Keine gültige E-Mail-Adresse angegeben!", MsgBoxStyle.Critical, "BriefManager - Vorab per E-Mail")
                     DisableBusy()
-                    Param.Close()
+                    addressBook.Close()
                     Return
                 End If
-                Me._settings.EmailRecipient.Recipient = Param.AdressBookEntry.Email
-                Param.Close()
+                Me._settings.EmailRecipient.Recipient = addressBook.AdressBookEntry.Email
+                addressBook.Close()
             End If
         End If
 
@@ -290,45 +290,45 @@ Public Class PrintDialog
             ' letter always needs a recipient. One entered by the trunk prompt above counts.
             If String.IsNullOrWhiteSpace(Me._settings.EmailRecipient.Recipient) Then
                 SetBusy("Onlinebrief E-Mail-Adresse wird abgefragt.")
-                Dim Param = New AddressBookWindow()
-                Param.Owner = Me
-                Dim result = Param.ShowDialog()
+                Dim addressBook = New AddressBookWindow()
+                addressBook.Owner = Me
+                Dim result = addressBook.ShowDialog()
                 If Not result = True Then
                     MsgBox("Keine E-Mail-Adresse angegeben!", MsgBoxStyle.Critical, "BriefManager - Onlinebrief E-Mail-Empfänger")
                     DisableBusy()
-                    Param.Close()
+                    addressBook.Close()
                     Return
-                ElseIf String.IsNullOrWhiteSpace(Param.AdressBookEntry.Email) Then
+                ElseIf String.IsNullOrWhiteSpace(addressBook.AdressBookEntry.Email) Then
                     MsgBox("Keine gültige E-Mail-Adresse angegeben!", MsgBoxStyle.Critical, "BriefManager - Onlinebrief  E-Mail-Empfänger")
                     DisableBusy()
-                    Param.Close()
+                    addressBook.Close()
                     Return
                 End If
-                Me._settings.EmailRecipient.Recipient = Param.AdressBookEntry.Email
-                Param.Close()
+                Me._settings.EmailRecipient.Recipient = addressBook.AdressBookEntry.Email
+                addressBook.Close()
             End If
             ' The fax number is asked for only when the signed-transport mode includes the
             ' FToAny bit.
             If (Me._settings.SignTransport.Transport And SignedTransportModeEnum.FToAny) <> 0 Then
                 If String.IsNullOrWhiteSpace(Me._settings.FaxTransport.Recipient) Then
                     SetBusy("Onlinebrief Fax-Nummer wird abgefragt.")
-                    Dim Param = New AddressBookWindow()
-                    Param.Owner = Me
-                    Dim result = Param.ShowDialog()
+                    Dim addressBook = New AddressBookWindow()
+                    addressBook.Owner = Me
+                    Dim result = addressBook.ShowDialog()
                     If Not result = True Then
                         MsgBox("Keine Fax-Nummer angegeben!", MsgBoxStyle.Critical, "BriefManager - Onlinebrief Fax")
                         DisableBusy()
-                        Param.Close()
+                        addressBook.Close()
                         Return
-                    ElseIf String.IsNullOrWhiteSpace(Param.AdressBookEntry.FaxCountry) OrElse String.IsNullOrWhiteSpace(Param.AdressBookEntry.FaxCode) OrElse String.IsNullOrWhiteSpace(Param.AdressBookEntry.Fax) Then
+                    ElseIf String.IsNullOrWhiteSpace(addressBook.AdressBookEntry.FaxCountry) OrElse String.IsNullOrWhiteSpace(addressBook.AdressBookEntry.FaxCode) OrElse String.IsNullOrWhiteSpace(addressBook.AdressBookEntry.Fax) Then
                         MsgBox("Keine gültige Fax-Nummer angegeben!", MsgBoxStyle.Critical, "BriefManager - Onlinebrief Fax")
                         DisableBusy()
-                        Param.Close()
+                        addressBook.Close()
                         Return
                     End If
 
-                    Me._settings.FaxTransport.Recipient = Tools.FixFaxNumber(Param.AdressBookEntry.FaxCountry & Param.AdressBookEntry.FaxCode & Param.AdressBookEntry.Fax)
-                    Param.Close()
+                    Me._settings.FaxTransport.Recipient = Tools.FixFaxNumber(addressBook.AdressBookEntry.FaxCountry & addressBook.AdressBookEntry.FaxCode & addressBook.AdressBookEntry.Fax)
+                    addressBook.Close()
                 End If
             End If
         End If
@@ -437,7 +437,7 @@ Public Class PrintDialog
         End If
     End Sub
 
-    Private Sub ShowPreviewThreaded(sneder As Object, e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub ShowPreviewThreaded(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
         SetBusy("Die Adress-Vorschau wird erstellt.")
         e.Result = Me._telvoliaService.GetAddressPreview(Me._settings, Me._file)
     End Sub
@@ -614,26 +614,26 @@ Public Class PrintDialog
     ''' cancel argument tells the merge to stop. Example: page 3 of 10 shows "Seite 3 / 10.".
     ''' </summary>
     Private Sub HandleMergeProgress(pages As Integer, page As Integer, ByRef cancel As Boolean)
-        If Me._bw_merger Is Nothing Then
+        If Me._optimizeWorker Is Nothing Then
             Return
         End If
         SetBusy($"Optimiere PDF-Dokument.{Environment.NewLine}Seite {page} / {pages}.")
-        cancel = Me._cancel_merger
+        cancel = Me._cancelOptimize
         If cancel Then
-            Me._bw_merger.CancelAsync()
+            Me._optimizeWorker.CancelAsync()
         End If
     End Sub
 
 
     ''' <summary>
     ''' Always optimises _original_file, so repeated runs never work on an already optimised
-    ''' file. Each call replaces _bw_merger with a new worker.
+    ''' file. Each call replaces _optimizeWorker with a new worker.
     ''' </summary>
     Private Sub OptimizeFile(Optional update_preview As Boolean = False)
-        Me._cancel_merger = False
-        Me._bw_merger = New BackgroundWorker()
-        Me._bw_merger.WorkerSupportsCancellation = True
-        AddHandler Me._bw_merger.DoWork, Sub(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+        Me._cancelOptimize = False
+        Me._optimizeWorker = New BackgroundWorker()
+        Me._optimizeWorker.WorkerSupportsCancellation = True
+        AddHandler Me._optimizeWorker.DoWork, Sub(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
                                              SetBusy("Optimiere PDF-Dokument")
                                              Dim bw As BackgroundWorker = DirectCast(sender, BackgroundWorker)
                                              ' MergeProgress is a shared event. It is removed on
@@ -647,9 +647,9 @@ Public Class PrintDialog
                                              ' Cancellation is detected either from the button
                                              ' flag or from CancelAsync. The flag is reset so the
                                              ' next run starts uncancelled.
-                                             If Me._cancel_merger Then
+                                             If Me._cancelOptimize Then
                                                  e.Cancel = True
-                                                 Me._cancel_merger = False
+                                                 Me._cancelOptimize = False
                                              ElseIf String.IsNullOrWhiteSpace(result) Then
                                                  RemoveHandler PdfService.MergeProgress, AddressOf HandleMergeProgress
                                                  ' An empty result counts as an error, so the
@@ -658,13 +658,13 @@ Public Class PrintDialog
                                              End If
                                              If bw.CancellationPending Then
                                                  e.Cancel = True
-                                                 Me._cancel_merger = False
+                                                 Me._cancelOptimize = False
                                              End If
                                              Finally
                                              RemoveHandler PdfService.MergeProgress, AddressOf HandleMergeProgress
                                              End Try
                                          End Sub
-        AddHandler Me._bw_merger.RunWorkerCompleted, Sub(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        AddHandler Me._optimizeWorker.RunWorkerCompleted, Sub(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
                                                          Me.CancelButtonVisibility = Visibility.Collapsed
                                                          CommandManager.InvalidateRequerySuggested()
                                                          If e.Cancelled Then
@@ -693,7 +693,7 @@ Public Class PrintDialog
                                                              End If
                                                          End If
                                                      End Sub
-        Me._bw_merger.RunWorkerAsync()
+        Me._optimizeWorker.RunWorkerAsync()
     End Sub
 
     ''' <summary>
@@ -701,7 +701,7 @@ Public Class PrintDialog
     ''' returns.
     ''' </summary>
     Private Sub Button_Click_Cancel(sender As Object, e As RoutedEventArgs)
-        Me._cancel_merger = True
+        Me._cancelOptimize = True
         e.Handled = True
     End Sub
 

@@ -11,13 +11,13 @@ Imports System.Windows.Media.Imaging
 ''' </summary>
 Public Class ResultWcr
     Implements INotifyPropertyChanged
-    Private _textContext As String
+    Private _textContent As String
     Public Property TextContent As String
         Get
-            Return _textContext
+            Return _textContent
         End Get
         Set(value As String)
-            _textContext = value
+            _textContent = value
             RaiseEvent PropertyChanged(Me, New PropertyChangedEventArgs("TextContent"))
         End Set
     End Property

@@ -70,15 +70,15 @@ Partial Public Class SmsInputControl
             ' The stored number holds country prefix, area code and local number together.
             ' This getter strips both prefixes and returns only the local part. As a side
             ' effect it moves the country and code combo boxes to the prefixes it finds.
-            Dim destination0 As String = Settings.SmsTransport.Recipient
-            destination0 = destination0.Replace(" ", "")
-            If String.IsNullOrWhiteSpace(destination0) Then Return destination0
+            Dim number As String = Settings.SmsTransport.Recipient
+            number = number.Replace(" ", "")
+            If String.IsNullOrWhiteSpace(number) Then Return number
 
             _readingRecipient = True
             For Each destinationCountriesSearch As String In Countries
-                If destination0.StartsWith(destinationCountriesSearch) Then
+                If number.StartsWith(destinationCountriesSearch) Then
                     'found the normal 2 digits country code 
-                    destination0 = destination0.Substring(destinationCountriesSearch.Length)
+                    number = number.Substring(destinationCountriesSearch.Length)
 
                     'set the combobox values of country and code
                     SmsCountry.SelectedValue = destinationCountriesSearch
@@ -89,9 +89,9 @@ Partial Public Class SmsInputControl
                 End If
                 ' Tries the "+" form of the country: the leading zeros are removed, so "0049" is
                 ' matched as "+49".
-                If destination0.StartsWith("+" & destinationCountriesSearch.TrimStart("0"c)) Then
+                If number.StartsWith("+" & destinationCountriesSearch.TrimStart("0"c)) Then
                     'found the 3 digits country code replacing with zero
-                    destination0 = destination0.Substring(("+" & destinationCountriesSearch.TrimStart("0"c)).Length)
+                    number = number.Substring(("+" & destinationCountriesSearch.TrimStart("0"c)).Length)
 
                     'set the combobox values of country and code
                     SmsCountry.SelectedValue = destinationCountriesSearch
@@ -104,16 +104,16 @@ Partial Public Class SmsInputControl
             _readingRecipient = False
 
             For Each destinationCodesSearch As String In Codes
-                If destination0.StartsWith(destinationCodesSearch) Then
+                If number.StartsWith(destinationCodesSearch) Then
                     'found the full 4 digits phone code 
-                    destination0 = destination0.Substring(destinationCodesSearch.Length)
+                    number = number.Substring(destinationCodesSearch.Length)
 
                     'set the combobox values of country and code
                     SmsCode.SelectedValue = destinationCodesSearch
                     Exit For
-                ElseIf destinationCodesSearch.StartsWith("0") AndAlso destination0.StartsWith(destinationCodesSearch.Substring(1)) Then
+                ElseIf destinationCodesSearch.StartsWith("0") AndAlso number.StartsWith(destinationCodesSearch.Substring(1)) Then
                     'found the phone code missing the leading zero
-                    destination0 = destination0.Substring(destinationCodesSearch.Length - 1)
+                    number = number.Substring(destinationCodesSearch.Length - 1)
 
                     'set the combobox values of country and code
                     SmsCode.SelectedValue = destinationCodesSearch
@@ -121,7 +121,7 @@ Partial Public Class SmsInputControl
                 End If
             Next
 
-            Return destination0
+            Return number
         End Get
         Set(value As String)
             ' The paste handler has already written the full number to the settings. The next
