@@ -104,8 +104,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
             catch (Exception ex)
             {
                 ProjectData.SetProjectError(ex);
-                var exception = ex;
-                _logger.Fatal("Exception while loading settings", exception);
+                _logger.Fatal("Exception while loading settings", ex);
                 s = new Settings();
                 ProjectData.ClearProjectError();
             }
@@ -141,10 +140,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception config dialog", _ex);
+                    _logger.Fatal("Exception config dialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -166,10 +163,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception sms dialog", _ex);
+                    _logger.Fatal("Exception sms dialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -190,10 +185,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception sms dialog", _ex);
+                    _logger.Fatal("Exception sms dialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -216,7 +209,6 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 catch (Exception ex)
                 {
                     ProjectData.SetProjectError(ex);
-                    var _ = ex;
                     ProjectData.ClearProjectError();
                     return;
                 }
@@ -236,10 +228,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception adjob dialog", _ex);
+                    _logger.Fatal("Exception adjob dialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -261,10 +251,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception adjob dialog", _ex);
+                    _logger.Fatal("Exception adjob dialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -287,10 +275,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception adjob dialog", _ex);
+                    _logger.Fatal("Exception adjob dialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -317,7 +303,6 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                         catch (Exception ex)
                         {
                             ProjectData.SetProjectError(ex);
-                            var _ = ex;
                             Interaction.MsgBox("TELVOLIA post - Stapelversand wurde bereits gestartet!",
                                 MsgBoxStyle.Critical, "TELVOLIA post - Stapelversand");
                             ProjectData.ClearProjectError();
@@ -341,10 +326,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception watcher dialog", _ex);
+                    _logger.Fatal("Exception watcher dialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -374,10 +357,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception watcher dialog", _ex);
+                    _logger.Fatal("Exception watcher dialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -417,10 +398,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 }
                 catch (Exception ex)
                 {
-                    var _ex = ex;
-                    _logger.Fatal("Exception simple printdialog", _ex);
+                    _logger.Fatal("Exception simple printdialog", ex);
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
                     Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                         "TELVOLIA post - BriefManager");
                     ProjectData.ClearProjectError();
@@ -453,8 +432,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 catch (Exception ex)
                 {
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
-                    _logger.Error("Exception while recognizing wcr", exception);
+                    _logger.Error("Exception while recognizing wcr", ex);
                     ProjectData.ClearProjectError();
                 }
 
@@ -470,8 +448,7 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                 catch (Exception ex)
                 {
                     ProjectData.SetProjectError(ex);
-                    var exception = ex;
-                    _logger.Error("Exception while recognizing wcr from xml", exception);
+                    _logger.Error("Exception while recognizing wcr from xml", ex);
                     ProjectData.ClearProjectError();
                 }
 
@@ -492,10 +469,8 @@ namespace Telvolia.SeltaVia.Hybrid.Printer.Plugin
                     }
                     catch (Exception ex)
                     {
-                        var _ex = ex;
-                        _logger.Fatal("Exception printdialog", _ex);
+                        _logger.Fatal("Exception printdialog", ex);
                         ProjectData.SetProjectError(ex);
-                        var exception = ex;
                         Interaction.MsgBox(LocalizationManager.GetString(Core.Localization.ErrorEnum.NotHandledErrorSeeLog), MsgBoxStyle.Critical,
                             "TELVOLIA post - BriefManager");
                         ProjectData.ClearProjectError();
