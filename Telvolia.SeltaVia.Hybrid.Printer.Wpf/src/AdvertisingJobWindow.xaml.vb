@@ -257,7 +257,7 @@ Partial Public Class AdvertisingJobForm
         ' The document name has the form "Kalkulation - day_month_year_hour_minute_second".
         Dim strPrintDocumentName As String = String.Format("Kalkulation - {0}", NowLocal.ToString("dd_MM_yyyy_HH_mm_ss"))
 
-        ' 2 Capture screen page../
+        ' Capture the window from the screen.
 
         ' ; Create a new bitmap image.
         ' ; Create a copy of the screen contents in a bitmap form
@@ -282,7 +282,7 @@ Partial Public Class AdvertisingJobForm
         End Using
 
 
-        ' 3 Print screen image .../
+        ' Print the captured image.
 
         ' ; initialize printing dialogs
         ' ; We will print in landscape mode
@@ -313,7 +313,7 @@ Partial Public Class AdvertisingJobForm
     Private Sub xxx_Next(sender As Object, e As RoutedEventArgs) Handles xxx.Next
         Try
 
-            If CType(xxx.CurrentPage, WizardPage).Name = "Page1" Then
+            If xxx.CurrentPage.Name = "Page1" Then
 
                 ' /* Dokumente überprüfen */
                 SetBusy("Dokumente werden geprüft.")
@@ -335,7 +335,7 @@ Partial Public Class AdvertisingJobForm
             End If
 
 
-            If CType(xxx.CurrentPage, WizardPage).Name = "Page2" Then
+            If xxx.CurrentPage.Name = "Page2" Then
 
                 ' /* Kosten abfragen */
                 SetBusy("Kosten werden abgefragt.")
@@ -356,7 +356,7 @@ Partial Public Class AdvertisingJobForm
                 Exit Try
             End If
 
-            If CType(xxx.CurrentPage, WizardPage).Name = "Page4" Then
+            If xxx.CurrentPage.Name = "Page4" Then
 
                 ' /* Auftrag senden... */
                 SetBusy("Auftrag wird gesendet.")
@@ -378,7 +378,7 @@ Partial Public Class AdvertisingJobForm
             End If
 
 
-            If CType(xxx.CurrentPage, WizardPage).Name = "Page5" Then
+            If xxx.CurrentPage.Name = "Page5" Then
 
                 ' /* Close wizard */
                 Close()
@@ -547,9 +547,9 @@ Partial Public Class AdvertisingJobForm
         Get
             If xxx.CurrentPage Is Nothing Then
                 Return "Weiter >"
-            ElseIf CType(xxx.CurrentPage, WizardPage).Name = "Page4" Then
+            ElseIf xxx.CurrentPage.Name = "Page4" Then
                 Return "Auftrag senden"
-            ElseIf CType(xxx.CurrentPage, WizardPage).Name = "Page5" Then
+            ElseIf xxx.CurrentPage.Name = "Page5" Then
                 Return "Schließen"
             Else
                 Return "Weiter >"
@@ -565,9 +565,9 @@ Partial Public Class AdvertisingJobForm
         Get
             If xxx.CurrentPage Is Nothing Then
                 Return "< Zurück"
-            ElseIf CType(xxx.CurrentPage, WizardPage).Name = "Page1" Then
+            ElseIf xxx.CurrentPage.Name = "Page1" Then
                 Return "Informationen"
-            ElseIf CType(xxx.CurrentPage, WizardPage).Name = "Page5" Then
+            ElseIf xxx.CurrentPage.Name = "Page5" Then
                 Return "Neuer Auftrag"
             Else
                 Return "< Zurück"
