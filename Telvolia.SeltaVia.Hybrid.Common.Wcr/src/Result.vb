@@ -154,9 +154,7 @@ Public Class Result
     Public Property Delivery As New Delivery
 
     Public Overrides Function ToString() As String
-        Dim Sb As New Text.StringBuilder
-
-        Return Sb.ToString
+        Return String.Empty
     End Function
 End Class
 

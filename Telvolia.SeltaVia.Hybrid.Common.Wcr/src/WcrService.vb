@@ -74,7 +74,7 @@ Public Class WcrService
             If .Testmode.HasValue Then
                 ' Boolean.ToString gives "True" or "False". Boolean.TryParse in Recognize ignores
                 ' case, so these values round-trip.
-                _sb.AppendLine(String.Format(" <Testmode>{0}</Testmode>", CStr(.Testmode.ToString)))
+                _sb.AppendLine(String.Format(" <Testmode>{0}</Testmode>", .Testmode.ToString))
             End If
 
             If Not String.IsNullOrWhiteSpace(.Filename) Then

@@ -415,9 +415,7 @@ Public Class StorageService
                     command.Parameters.Add(New SqlCeParameter("Threaded", False))
                     command.Parameters.Add(New SqlCeParameter("RetryCount", 0))
                     command.Parameters.Add(New SqlCeParameter("JobData", XmlService.XMLSerialize(job)))
-                    ' The job must also be a ThreadedParam. If the cast fails, the exception
-                    ' is caught and Add returns False.
-                    command.Parameters.Add(New SqlCeParameter("Username", DirectCast(job, ThreadedParam).Settings.Username))
+                    command.Parameters.Add(New SqlCeParameter("Username", job.Settings.Username))
                     command.Parameters.Add(New SqlCeParameter("Disabled", False))
                     command.ExecuteScalar()
                 End Using

@@ -244,10 +244,9 @@ Public Class AddressBookWindow : Inherits Window : Implements INotifyPropertyCha
   End Sub
 
   Private Sub CommandAdressBookGroupEdit_Executed(sender As Object, e As ExecutedRoutedEventArgs)
-    Dim g = New AdressBookGroup With {
+    Dim editWindow As New AdressBookGroup With {
       .Owner = Me
     }
-    Dim editWindow As AdressBookGroup = g
     ' The dialog works on a clone. On OK only Name is copied back into the selected group before
     ' it is saved.
     Dim gr = CType(Me.Group.Clone, AddressbookGroupEntry)

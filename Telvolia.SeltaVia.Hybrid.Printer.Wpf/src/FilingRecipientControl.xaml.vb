@@ -32,7 +32,7 @@ Public Class FilingRecipientUserControl
     Public Event PropertyChanged As PropertyChangedEventHandler Implements INotifyPropertyChanged.PropertyChanged
 
     Private Sub PriceListClick(sender As Object, e As RoutedEventArgs)
-        Dim oe = Process.Start("explorer.exe", "https://portal.example/PriceList/OnlineFaxEMail")
+        Process.Start("explorer.exe", "https://portal.example/PriceList/OnlineFaxEMail")
         e.Handled = True
     End Sub
 

@@ -177,7 +177,7 @@ Public Class PostManagerPanel
         Dim w As New System.ComponentModel.BackgroundWorker()
         AddHandler w.DoWork, AddressOf ShowEPaper
         AddHandler w.RunWorkerCompleted, AddressOf ShowEPaperCompleted
-        w.RunWorkerAsync(CType(Settings.PostManager.PaperFirstPage, Object))
+        w.RunWorkerAsync(Settings.PostManager.PaperFirstPage)
         e.Handled = True
     End Sub
 
@@ -191,7 +191,7 @@ Public Class PostManagerPanel
         Dim w As New System.ComponentModel.BackgroundWorker()
         AddHandler w.DoWork, AddressOf ShowEPaper
         AddHandler w.RunWorkerCompleted, AddressOf ShowEPaperCompleted
-        w.RunWorkerAsync(CType(Settings.PostManager.PaperAllOtherPages, Object))
+        w.RunWorkerAsync(Settings.PostManager.PaperAllOtherPages)
         e.Handled = True
     End Sub
 

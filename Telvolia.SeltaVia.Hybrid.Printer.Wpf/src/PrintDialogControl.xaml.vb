@@ -236,9 +236,8 @@ Public Class PrintDialog2
                 Return PrintModeEnum.None
             End If
 
-            Dim isTrue As Boolean = True
             ' Select Case True: the first case whose comparison is true wins.
-            Select Case isTrue
+            Select Case True
                 Case tabPrintDialog.SelectedItem Is tabHybridbrief
                     Return PrintModeEnum.Hybridbrief
                 Case tabPrintDialog.SelectedItem Is tabOnlinebrief
@@ -318,8 +317,7 @@ Public Class PrintDialog2
                 End If
             End If
 
-            Dim isTrue As Boolean = True
-            Select Case isTrue
+            Select Case True
                 Case tabPrintDialog.SelectedItem Is tabHybridbrief
                     'Duplicate and PaymentForm
                     If _settings.Duplicate.Active AndAlso _settings.Printing.PaymentForm Then
@@ -418,8 +416,7 @@ Public Class PrintDialog2
                 End If
             End If
 
-            Dim isTrue As Boolean = True
-            Select Case isTrue
+            Select Case True
                 Case tabPrintDialog.SelectedItem Is tabHybridbrief
                     'Duplicate and PaymentForm
                     If _settings.Duplicate.Active AndAlso _settings.Printing.PaymentForm Then

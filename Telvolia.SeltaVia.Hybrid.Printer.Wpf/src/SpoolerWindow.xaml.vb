@@ -423,10 +423,9 @@ Public Class SpoolerWindow
         Try
             If sender Is Nothing Then Return
             Dim item = CType(CType(sender, DataGridRow).DataContext, PrintJob)
-            ' SourceFile is read through ThreadedParam. Explorer opens the file with its
-            ' associated program.
-            If File.Exists(CType(item, ThreadedParam).SourceFile) Then
-                Process.Start("explorer.exe", CType(item, ThreadedParam).SourceFile)
+            ' Explorer opens the file with its associated program.
+            If File.Exists(item.SourceFile) Then
+                Process.Start("explorer.exe", item.SourceFile)
             Else
                 MsgBox("Die gewünschte Datei existiert nicht mehr.", MsgBoxStyle.Information, "BriefManager - Spooler")
             End If
