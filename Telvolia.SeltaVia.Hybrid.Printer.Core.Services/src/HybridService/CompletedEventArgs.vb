@@ -4,8 +4,9 @@ Option Explicit On
 Namespace HybridService
     
     ''' <summary>
-    ''' Completed-event arguments of the operations whose classes Reference.7.vb and Reference.8.vb
-    ''' lack, in the same form: Result rethrows a failed or cancelled call, else casts results(0).
+    ''' Completed-event arguments of the operations whose classes Reference.CompletedEventArgs.vb and
+    ''' Reference.InvoiceAndPresetCompletedEventArgs.vb lack, in the same form: Result rethrows a
+    ''' failed or cancelled call, else casts results(0).
     ''' </summary>
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")>  _
