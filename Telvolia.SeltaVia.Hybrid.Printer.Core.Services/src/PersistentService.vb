@@ -119,8 +119,6 @@ Public Class PersistentService
     Public Function Load(ByVal override As Boolean) As IList(Of PrintJob)
         Try
 
-            WaitWhileLocked()
-
             Lock()
 
             LoadInternal(override)
@@ -140,8 +138,6 @@ Public Class PersistentService
     Public Sub Add(job As PrintJob)
 
         Try
-            WaitWhileLocked()
-
             Lock()
 
             LoadInternal(False)
@@ -166,7 +162,6 @@ Public Class PersistentService
 
         Try
 
-            WaitWhileLocked()
             Lock()
 
             LoadInternal(False)
@@ -208,7 +203,7 @@ Public Class PersistentService
         End If
     End Sub
 
-    Private Sub WaitWhileLocked()
+    Private Sub Lock()
         ' Polls every 100 ms until the current holder calls UnLock, then takes the flag.
         Do
             SyncLock _gate
@@ -275,7 +270,6 @@ Public Class PersistentService
 
     Private Sub SaveToFileTimer(sender As Object, e As Timers.ElapsedEventArgs)
         Try
-            WaitWhileLocked()
             Lock()
             SaveToFile(sender, e)
         Catch ex As Exception
@@ -292,7 +286,6 @@ Public Class PersistentService
     ''' </summary>
     Public Sub SaveToFile()
         Try
-            WaitWhileLocked()
             Lock()
             SaveToFile(True, Nothing)
         Catch ex As Exception
@@ -394,10 +387,6 @@ Public Class PersistentService
         End If
 
 
-    End Sub
-
-    Private Sub Lock()
-        _locked = True
     End Sub
 
     Private Sub UnLock()
