@@ -641,27 +641,26 @@ Public Class PrintDialog
                                              ' so handlers do not pile up across runs.
                                              AddHandler PdfService.MergeProgress, AddressOf HandleMergeProgress
                                              Try
-                                             Me.CancelButtonVisibility = Visibility.Visible
-                                             Dim result = PdfService.OptimizePdf(Me._original_file)
-                                             e.Result = result
-                                             ' Cancellation is detected either from the button
-                                             ' flag or from CancelAsync. The flag is reset so the
-                                             ' next run starts uncancelled.
-                                             If Me._cancelOptimize Then
-                                                 e.Cancel = True
-                                                 Me._cancelOptimize = False
-                                             ElseIf String.IsNullOrWhiteSpace(result) Then
-                                                 RemoveHandler PdfService.MergeProgress, AddressOf HandleMergeProgress
-                                                 ' An empty result counts as an error, so the
-                                                 ' completion handler switches optimisation off.
-                                                 Throw New Exception("no result from merge smart")
-                                             End If
-                                             If bw.CancellationPending Then
-                                                 e.Cancel = True
-                                                 Me._cancelOptimize = False
-                                             End If
+                                                 Me.CancelButtonVisibility = Visibility.Visible
+                                                 Dim result = PdfService.OptimizePdf(Me._original_file)
+                                                 e.Result = result
+                                                 ' Cancellation is detected either from the button
+                                                 ' flag or from CancelAsync. The flag is reset so the
+                                                 ' next run starts uncancelled.
+                                                 If Me._cancelOptimize Then
+                                                     e.Cancel = True
+                                                     Me._cancelOptimize = False
+                                                 ElseIf String.IsNullOrWhiteSpace(result) Then
+                                                     ' An empty result counts as an error, so the
+                                                     ' completion handler switches optimisation off.
+                                                     Throw New Exception("no result from merge smart")
+                                                 End If
+                                                 If bw.CancellationPending Then
+                                                     e.Cancel = True
+                                                     Me._cancelOptimize = False
+                                                 End If
                                              Finally
-                                             RemoveHandler PdfService.MergeProgress, AddressOf HandleMergeProgress
+                                                 RemoveHandler PdfService.MergeProgress, AddressOf HandleMergeProgress
                                              End Try
                                          End Sub
         AddHandler Me._optimizeWorker.RunWorkerCompleted, Sub(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
