@@ -133,7 +133,7 @@ Public Class BMService
                     If _logger.IsDebugEnabled Then _logger.DebugFormat("Waiting for free threads ...")
                 Loop
 
-                _runningThreads += 1
+                Threading.Interlocked.Increment(_runningThreads)
 
                 'create new threaded worker
                 _logger.Debug("adding entry for threaded processing")
@@ -159,7 +159,7 @@ Public Class BMService
 
         If _logger.IsDebugEnabled Then _logger.DebugFormat("Thread completed")
 
-        _runningThreads -= 1
+        Threading.Interlocked.Decrement(_runningThreads)
 
     End Sub
 
@@ -440,9 +440,9 @@ Public Class BMService
                 'delete it
                 _storageService.DeleteEntry(_j)
 
-                'delete the sourcefile
+                'delete the sourcefile, if the job's settings ask for it (a /SENDTO file is kept)
                 Try
-                    File.Delete(_j.SourceFile)
+                    If _j.Settings.DeleteSource Then File.Delete(_j.SourceFile)
 
                 Catch ex As Exception
                     _logger.Error("Exception while deleting sourcefile => " & _j.SourceFile, ex)

@@ -171,7 +171,9 @@ Public Class ServerTests
     <Fact>
     Public Sub DisableEnableAndDeleteChangeAQueuedJobAndTheListsShowIt()
         _server.PauseSending()
-        Dim job = Queue(Login("tester", "geheim"))
+        Dim printed = Login("tester", "geheim")
+        printed.DeleteSource = True
+        Dim job = Queue(printed)
         Dim other = Queue(Login("tester", "geheim"))
         Assert.Equal(job.Id, Assert.Single(_server.GetPrintQueueEntriesByUsername(job.Settings.Username)).Id)
         Assert.Subset(_server.GetPrintQueueEntries().Select(Function(j) j.Id).ToHashSet(), New HashSet(Of String)({job.Id, other.Id}))
@@ -189,6 +191,8 @@ Public Class ServerTests
         Assert.Empty(_server.GetPrintQueueEntriesByUsername(job.Settings.Username))
         Assert.False(File.Exists(job.SourceFile))
         Assert.True(_server.DisablePrintJob(other.Id) AndAlso _server.DeletePrintJob(other.Id))
+        ' Its settings keep the source, as for a /SENDTO file.
+        Assert.True(File.Exists(other.SourceFile))
 
         Dim unknown = Guid.NewGuid().ToString()
         Assert.False(_server.DisablePrintJob(unknown) OrElse _server.EnablePrintJob(unknown) OrElse _server.ResetPrintJob(unknown) OrElse _server.DeletePrintJob(unknown))
