@@ -142,7 +142,7 @@ Public Module Tools
                     ' circular
                     If .Circular.Active.HasValue Then
                         settings.Circular.Active = .Circular.Active.Value
-                        settings.Circular.Attachments = .Circular.Attachments.Value
+                        If .Circular.Attachments.HasValue Then settings.Circular.Attachments = .Circular.Attachments.Value
                         If .Circular.PageCount.HasValue Then settings.Circular.PageCount = .Circular.PageCount.Value
                         settings.Circular.PageMark = .Circular.PageMark
                     End If
@@ -257,7 +257,7 @@ Public Module Tools
             _logger.Debug("Try reading windows username")
 
             If (Not String.IsNullOrWhiteSpace(Environment.UserDomainName)) Then
-                Return Environment.UserDomainName & "\\" & Environment.UserName
+                Return Environment.UserDomainName & "\" & Environment.UserName
             Else
                 Return Environment.UserName
             End If

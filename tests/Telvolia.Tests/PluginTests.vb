@@ -29,7 +29,7 @@ Public Class PluginTests
             "<Printing><Duplex>True</Duplex></Printing>" & vbLf &
             "<Email><Active>True</Active><Recipient>kunde@example.org</Recipient><Subject>Rechnung 4711</Subject></Email>" & vbLf &
             "<Copies><Active>True</Active><Count>2</Count><Text>Kopie</Text></Copies></BriefManager>"))
-        IO.File.WriteAllText(file & ".xml", "<BriefManager><Fax><Active>True</Active><Recipient>0049301234567</Recipient></Fax></BriefManager>")
+        IO.File.WriteAllText(file & ".xml", "<BriefManager><Circular><Active>True</Active></Circular><Fax><Active>True</Active><Recipient>0049301234567</Recipient></Fax></BriefManager>")
 
         ' Run with the file alone: no /SENDTO, the tags of the PDF, then of its sidecar. A fresh install opens
         ' PrintDialog; stored settings with ShowSettings off take the silent path followed here.
@@ -49,10 +49,10 @@ Public Class PluginTests
         Dim job = _server.GetPrintQueueEntries().Single(Function(j) j.SourceFile = optimized)
         Assert.Equal(PrintModeEnum.EasyPrint, job.Channel)
         With job.Settings
-            Assert.Equal({"kunde@example.org", "Rechnung 4711", "0049301234567", "Kopie"},
-                         {.EmailRecipient.Recipient, .EmailRecipient.Subject, .FaxTransport.Recipient, .Copies.Text})
+            Assert.Equal({"kunde@example.org", "Rechnung 4711", "0049301234567", "Kopie", Environment.UserDomainName & "\" & Environment.UserName},
+                         {.EmailRecipient.Recipient, .EmailRecipient.Subject, .FaxTransport.Recipient, .Copies.Text, .Username})
             Assert.Equal(2, .Copies.Count)
-            Assert.True(.EmailRecipient.Active AndAlso .FaxTransport.Active AndAlso .Copies.Active AndAlso .Printing.Duplex AndAlso .Testmode AndAlso .DeleteSource)
+            Assert.True(.EmailRecipient.Active AndAlso .FaxTransport.Active AndAlso .Circular.Active AndAlso .Copies.Active AndAlso .Printing.Duplex AndAlso .Testmode AndAlso .DeleteSource)
         End With
         Assert.True(_server.DisablePrintJob(job.Id) AndAlso _server.DeletePrintJob(job.Id))
     End Sub
