@@ -25,6 +25,8 @@ Public NotInheritable Class CertifiedConverter : Implements IValueConverter
 
 	Public Function ConvertBack(value As Object, targetType As Type, parameter As Object, culture As Globalization.CultureInfo) As Object Implements IValueConverter.ConvertBack
 
+		' The button being unchecked leaves the source to the one being checked.
+		If Not CBool(value) Then Return Binding.DoNothing
 		Select Case parameter
 			Case 0
 				If CBool(value) Then Return 0
@@ -34,7 +36,7 @@ Public NotInheritable Class CertifiedConverter : Implements IValueConverter
 				If CBool(value) Then Return 2
 		End Select
 
-		' Unchecking, or a parameter outside 0–2, writes back 0.
+		' A parameter outside 0–2 writes back 0.
 		Return 0
 	End Function
 End Class
