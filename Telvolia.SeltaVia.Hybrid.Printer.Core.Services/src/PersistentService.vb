@@ -260,10 +260,11 @@ Public Class PersistentService
             End If
 
         Catch ex As Exception
-            ' If reading, decrypting or deserializing fails, the file is deleted and _list keeps
-            ' its previous contents.
+            ' If reading, decrypting or deserializing fails, the file is moved aside under a name
+            ' with the time, so its jobs are kept, and _list keeps its previous contents or starts empty.
             If _logger.IsErrorEnabled Then _logger.Error("Exception", ex)
-            File.Delete(FullFilename)
+            File.Move(FullFilename, FullFilename & "." & Date.Now.Ticks)
+            If _list Is Nothing Then _list = New List(Of PrintJob)
         End Try
 
     End Sub
